@@ -1,0 +1,12 @@
+using System;
+
+namespace DRADETEC.Net
+{
+	internal class NetworkException:System.Exception
+	{
+		internal NetworkException():base()
+		{
+
+		}
+	}
+}

@@ -1,0 +1,255 @@
+using System;
+using System.IO;
+using System.Net.Sockets;
+using System.Threading;
+using DRADETEC.Net;
+using Mail.Pop.Command;
+
+namespace DRADETEC.Pop
+{
+	internal partial class PopConnection
+	{
+		/// <summary>CRLF</summary>
+		public const string LineEnd = "\r\n";
+		/// <summary>複数行応答の終端</summary>
+		public const string MultiLineTerminator = "\r\n.\r\n";
+
+		/// <summary>送受信バッファサイズ</summary>
+		private const int TransferBufferSize = 1024 * 10;
+
+		/// <summary>メッセージ受信</summary>
+		private EventHandler _MessageReceive;
+		/// <summary>メッセージ受信</summary>
+		private MessageReceiveHandler _MessageReceive_EX;
+		/// <summary>メッセージ送信</summary>
+		private MessageSendHandler _MessageSend;
+		/// <summary>アドレス</summary>
+		private string _HostName;
+		/// <summary>ポート番号</summary>
+		private int _Port;
+		/// <summary>応答待ち時間（秒）</summary>
+		private int _TimeOut;
+		/// <summary>keepalive間隔（秒）</summary>
+		private int _KeepAlive;
+		/// <summary>通信ストリーム</summary>
+		private Stream _Network;
+		/// <summary>TCP接続</summary>
+		private TcpClient _NetworkStream;
+		/// <summary>送信用キュー</summary>
+		private PopCommandQueue _SendQueue;
+		/// <summary>送信結果を受け取る</summary>
+		private PopEventQueue _ReceiveQueue;
+		/// <summary>送信処理用のスレッド</summary>
+		private Thread _SendThread;
+		/// <summary>受信処理用のスレッド</summary>
+		private Thread _ReceiveThread;
+		/// <summary>メッセージログ</summary>
+		private MessageLog _MessageLog;
+		/// <summary>ロック用のオブジェクト</summary>
+		private readonly object _QueueSendLock;
+		/// <summary>ロック用のオブジェクト</summary>
+		private readonly object _QueueReceiveLock;
+		/// <summary>ロック用のオブジェクト</summary>
+		private readonly object _IterlockLock;
+
+		/// <summary>
+		/// 送信中のメッセージをWatchする
+		/// </summary>
+		/// <param name="o"></param>
+		private void OnMessageSend( MessageArgs o )
+		{
+			if( this._MessageSend != null )
+				this._MessageSend( this, o );
+		}
+
+		/// <summary>
+		/// 接続待ち時間
+		/// </summary>
+		public int TimeoutSeconds
+		{
+			get { return this._TimeOut; }
+			set
+			{
+				this._TimeOut = value;
+				if( this._NetworkStream != null )
+				{
+					this._NetworkStream.ReceiveTimeout = this._TimeOut * 1000;
+					this._NetworkStream.SendTimeout = this._TimeOut * 1000;
+				}
+			}
+		}
+
+		/// <summary>
+		/// 生成
+		/// </summary>
+		/// <param name="HostName">プロトコルを喋る相手のアドレス</param>
+		/// <param name="Port">プロトコルを喋る相手のポート番号</param>
+		/// <param name="LogWriter">メッセージログ</param>
+		public PopConnection( string HostName, int Port, MessageLog LogWriter )
+		{
+			this._HostName = HostName;
+			this._Port = Port;
+			this._SendQueue = new PopCommandQueue();
+			this._ReceiveQueue = new PopEventQueue();
+			this._MessageLog = LogWriter;
+			this._QueueSendLock = new object();
+			this._QueueReceiveLock = new object();
+			this._IterlockLock = new object();
+		}
+
+		/// <summary>
+		/// セッション終了
+		/// </summary>
+		public void Close()
+		{
+			if(this._NetworkStream != null && this._NetworkStream.Connected)
+			{
+				this._NetworkStream.Close();
+				this._NetworkStream = null;
+			}
+		}
+
+		/// <summary>
+		/// コマンドの処理が終わるまで、送受信のイベントを配信する
+		/// </summary>
+		/// <param name="Command">送信するコマンドデータ</param>
+		/// <param name="EndProcedures">イベント配信ごとに呼び出す処理</param>
+		private void SendMessage( PopCommand Command, CommandCallback EndProcedures )
+		{
+			while(Command.Completed == false ||
+				Command.EventQueue.Count != 0 ||
+				this._MessageLog.HasNewMessages)
+			{
+				lock(this._IterlockLock)
+				{
+					//メッセージ作成を待っている
+					Monitor.Wait( this._IterlockLock, 100 );
+				}
+				
+				while(Command.EventQueue.Count != 0)
+				{
+					PopEventQueue.PopEvent Temp = Command.EventQueue.Dequeue();
+					switch(Temp.Kind)
+					{
+						case PopEventQueue.PopEvent.PopEventKind.MessageSend:
+							this.OnMessageSend(Temp.Args);
+							break;
+						case PopEventQueue.PopEvent.PopEventKind.MessageReceive:
+							this.OnMessageReceive(Temp.Args);
+							break;
+					}
+				}
+
+				if(EndProcedures != null)
+				{
+					EndProcedures( Command );
+				}
+
+				//ログがたまってたら、チェックする
+				if( this._MessageLog.HasNewMessages )
+					this._MessageLog.NotifyNewMessage();
+			}
+		}
+
+		/// <summary>
+		/// キューに溜まっているコマンドを送信する
+		/// </summary>
+		private void SendProcess()
+		{
+			while(this._NetworkStream != null)
+			{
+				//送信キューが次のデータを要求するのを待つ
+				lock(this._QueueSendLock)
+				{
+					while(this._SendQueue.Count == 0)
+					{
+						if(Monitor.Wait( this._QueueSendLock, new TimeSpan( 0, 0, 0, this._KeepAlive )) == false )
+							this.OnMessageNewEvent( EventArgs.Empty );
+					}
+				}
+
+				//送信キューからデータを取り出して送信する
+				PopCommand RequetData = this._SendQueue.Dequeue();
+				RequetData.MessageSend += new MessageSendHandler( this.AddSendEvent );
+				RequetData.MessageReceive += new MessageReceiveHandler( this.AddReceiveEvent );
+				RequetData.SendRequest( this._Network, this._TimeOut );
+				RequetData.MessageSend -= new MessageSendHandler( this.AddSendEvent );
+				RequetData.MessageReceive -= new MessageReceiveHandler( this.AddReceiveEvent );
+				
+				lock(this._IterlockLock)
+				{
+					Monitor.PulseAll( this._IterlockLock );
+				}
+			}
+
+			lock(this._QueueReceiveLock)
+			{
+				Monitor.PulseAll( this._QueueReceiveLock );
+			}
+		}
+
+		/// <summary>
+		/// 受信処理
+		/// </summary>
+		private void ReceiveProcess()
+		{
+			while( this._NetworkStream != null )
+			{
+				lock(this._QueueReceiveLock)
+				{
+					while(this._ReceiveQueue.Count == 0)
+					{
+						if( this._NetworkStream == null )
+							break;
+
+						Monitor.Wait( this._QueueReceiveLock );
+					}
+				}
+
+				while(this._ReceiveQueue.Count != 0)
+				{
+					PopEventQueue.PopEvent Temp = this._ReceiveQueue.Dequeue();
+					switch(Temp.Kind)
+					{
+						case PopEventQueue.PopEvent.PopEventKind.MessageSend:
+							this.OnMessageSend( Temp.Args );
+							break;
+						case PopEventQueue.PopEvent.PopEventKind.MessageReceive:
+							this.OnMessageReceive( Temp.Args );
+							break;
+					}
+				}
+
+				//ログがたまってたら、チェックする
+				if( this._MessageLog.HasNewMessages )
+					this._MessageLog.NotifyNewMessage();
+			}
+		}
+
+		/// <summary>
+		/// 送信後処理用
+		/// </summary>
+		/// <param name="o"></param>
+		/// <param name="e"></param>
+		private void AddSendEvent( object o, MessageArgs e )
+		{
+			PopCommand Temp = (PopCommand)o;
+			lock(this._QueueReceiveLock)
+			{
+				this._MessageLog.Enqueue( e );
+				if( Temp.IsPriority == true )
+					this._ReceiveQueue.Enqueue(
+						new PopEventQueue.PopEvent( PopEventQueue.PopEvent.PopEventKind.MessageSend, e ) );
+				Monitor.PulseAll( this._QueueReceiveLock );
+			}
+			lock(this._IterlockLock)
+			{
+				Monitor.PulseAll( this._IterlockLock );
+			}
+		}
+
+		/// <summary>コマンドの処理中に呼び出される</summary>
+		/// <param name="Command"></param>
+		public delegate void CommandCallback( PopCommand Command );
+	}
+}

@@ -1,0 +1,9 @@
+namespace DRADETEC.Reader
+{
+	internal class TextDecoder
+	{
+		public TextDecoder()
+		{
+		}
+	}
+}

@@ -1,0 +1,10 @@
+using System;
+
+namespace Mail.Smtp
+{
+	class SmtpException : System.Exception
+	{
+		internal SmtpException()
+		{ }
+	}
+}

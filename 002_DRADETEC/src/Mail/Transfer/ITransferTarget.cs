@@ -1,0 +1,10 @@
+namespace Mail.Transfer
+{
+	internal interface ITransferTarget
+	{
+		string Destination
+		{
+			get;
+		}
+	}
+}
