@@ -69,4 +69,14 @@ Partial Class MainForm
     Friend WithEvents BindingNavigator1 As System.Windows.Forms.BindingNavigator
     Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents btnImportPath As System.Windows.Forms.Button
+    Friend WithEvents btnSendListClear As System.Windows.Forms.Button
+    Friend WithEvents btnExport As System.Windows.Forms.Button
+    Friend WithEvents btnExportPath As System.Windows.Forms.Button
+    Friend WithEvents txtExportPath As System.Windows.Forms.TextBox
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents cboSmtpAuth As System.Windows.Forms.ComboBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents chkFile0InBody As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFile0InSubject As System.Windows.Forms.CheckBox
 End Class

@@ -84,7 +84,8 @@ Partial Public Class MainForm
             My.Settings.MainForm_Location_Y = Me.Location.Y
             My.Settings.MainForm_WindowState = Me.WindowState
 
-            '設定を保存
+            '設定を保存 (Mono saves a never-edited default as an empty string unless it is set once)
+            For Each pv As System.Configuration.SettingsPropertyValue In My.Settings.PropertyValues : pv.PropertyValue = pv.PropertyValue : Next
             My.Settings.Save()
 
             'シリアルの保存

@@ -12,7 +12,7 @@ Imports System.Reflection.Assembly
 Imports System.IO.Path
 Imports ICSharpCode.SharpZipLib.Zip
 Imports ICSharpCode.SharpZipLib.Core
-Imports ICSharpCode.SharpZipLib.Checksums
+Imports ICSharpCode.SharpZipLib.Checksum
 
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
@@ -126,7 +126,7 @@ Partial Public Class MainForm
             Dim ofd As New OpenFileDialog()
             ofd.Filter = "すべてのファイル (*.*)|*.*"
             Dim folder As String = DirectCast(openFileForm(openFileButton), TextBox).Text
-            If Not File.Exists(folder) Then
+            If Not IO.File.Exists(folder) Then
                 folder = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
                 ofd.InitialDirectory = folder
             Else
@@ -184,7 +184,7 @@ Partial Public Class MainForm
             Dim filePath As String = txtImportPath.Text
 
             Dim SendList As MyDBDataSet.SendListDataTable
-            If Not File.Exists(filePath) Then
+            If Not IO.File.Exists(filePath) Then
                 MessageBox.Show(filePath & " が見つかりません。")
                 Return
             End If
@@ -453,7 +453,7 @@ Partial Public Class MainForm
                 '@テキスト部に@file0を貼り付ける@
                 Dim file0filepath As String = ""
                 If Not row.IsFile0Null Then file0filepath = row.File0()
-                If File.Exists(file0filepath) Then
+                If IO.File.Exists(file0filepath) Then
                     file0str = My.Computer.FileSystem.ReadAllText(file0filepath, System.Text.Encoding.GetEncoding("Shift_JIS"))
                     '@件名部に@file0の１行目を貼り付ける@
                     If chkFile0InSubject.Checked Then
@@ -463,7 +463,7 @@ Partial Public Class MainForm
                         defbodylocal = file0str
                     End If
                 Else
-                    If File.Exists(txtFile0.Text) Then
+                    If IO.File.Exists(txtFile0.Text) Then
                         file0bodystr = My.Computer.FileSystem.ReadAllText(txtFile0.Text, System.Text.Encoding.GetEncoding("Shift_JIS"))
                         '@件名部に@file0の１行目を貼り付ける@
                         If chkFile0InSubject.Checked Then

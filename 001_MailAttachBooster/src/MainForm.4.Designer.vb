@@ -65,4 +65,57 @@ Partial Class MainForm
     Friend WithEvents StateFile4DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents StateFile5DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents StateFile6DataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtFile0 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile0 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll0 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile0 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile1 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile1 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile1 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile2 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile2 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile2 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile3 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile3 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile4 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile4 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile4 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile5 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile5 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile5 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile6 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile6 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile6 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile7 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile7 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll7 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile7 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile8 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile8 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile8 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtFile9 As System.Windows.Forms.TextBox
+    Friend WithEvents btnFile9 As System.Windows.Forms.Button
+    Friend WithEvents chkPackAll9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPackFile9 As System.Windows.Forms.CheckBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
 End Class

@@ -363,6 +363,7 @@ Partial Class MainForm
         '
         'grdSendList
         '
+        Me.grdSendList.AllowUserToAddRows = False
         Me.grdSendList.AllowUserToOrderColumns = True
         Me.grdSendList.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
@@ -2880,10 +2881,12 @@ Partial Class MainForm
         '
         'txtSettingPath
         '
+        Me.txtSettingPath.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "MainForm_txtSettingPath_Text", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.txtSettingPath.Location = New System.Drawing.Point(103, 305)
         Me.txtSettingPath.Name = "txtSettingPath"
         Me.txtSettingPath.Size = New System.Drawing.Size(388, 19)
         Me.txtSettingPath.TabIndex = 4
+        Me.txtSettingPath.Text = My.MySettings.Default.MainForm_txtSettingPath_Text
         '
         'LicenseListDataGridView
         '

@@ -28,7 +28,23 @@ namespace DRADETEC
 		/// </summary>
 		internal static string NewLine = "\r\n";
 
-		private static string MailAddressPattern;
+		internal static string MailAddressPattern;
+
+		/// <summary>
+		/// ヘッダー行を最初の区切り文字で名前と値に分ける（名前は前後、値は先頭の空白を除く）
+		/// </summary>
+		internal static void Split( ref string Source, char Separator, out string Name, out string Value )
+		{
+			int index = Source.IndexOf( Separator );
+			if( index < 0 )
+			{
+				Name = Source.Trim();
+				Value = string.Empty;
+				return;
+			}
+			Name = Source.Substring( 0, index ).Trim();
+			Value = Source.Substring( index + 1 ).TrimStart( ' ', '\t' );
+		}
 
 		static MailDefaults()
 		{

@@ -210,12 +210,47 @@ namespace DRADETEC.Net {
                 return false;
             }
             DeleteCommand Comm = new DeleteCommand(Num, false);
-            Pop.Connection.Set(Comm);
+            Pop.Connection.SendMessage(Comm);
             if (!Comm.IsSuccessful) {
                 return true;
             } else {
                 return false;
             }
+        }
+        /// <summary>ヘッダ部をTOPコマンドで取得する。完了すると<see cref="HeaderStream"/>に入り、<see cref="HeaderLoaded"/>が発生する。</summary>
+        /// <returns>取得に成功した場合は<b>True</b>。失敗した場合は<b>False</b></returns>
+        public bool LoadHeader() {
+            return Load(new TopCommand(Num, Size, false));
+        }
+        /// <summary>ヘッダ部を非同期で取得する。</summary>
+        /// <returns>取得を受け付けたかどうか。接続していない場合は<b>False</b></returns>
+        public bool LoadHeaderAnsync() {
+            return Load(new TopCommand(Num, Size, true));
+        }
+        /// <summary>メールデータ全体をRETRコマンドで取得する。完了すると<see cref="DataStream"/>に入り、<see cref="BodyLoaded"/>が発生する。</summary>
+        /// <returns>取得に成功した場合は<b>True</b>。失敗した場合は<b>False</b></returns>
+        public bool LoadBody() {
+            return Load(new RetrieveCommand(Num, Size, false));
+        }
+        /// <summary>メールデータ全体を非同期で取得する。</summary>
+        /// <returns>取得を受け付けたかどうか。接続していない場合は<b>False</b></returns>
+        public bool LoadBodyAnsync() {
+            return Load(new RetrieveCommand(Num, Size, true));
+        }
+        /// <summary>TOP/RETRコマンドに受信イベントをつないで送信する</summary>
+        private bool Load(PopMultilineCommand Comm) {
+            if (!Pop.Connected) {
+                return false;
+            }
+            if (Comm is TopCommand) {
+                Comm.DataReceived += new DataReceiveHandler(Command_HeaderDataReceive);
+                Comm.ReceiveCompleted += new EventHandler(Command_HeaderLoaded);
+            } else {
+                Comm.DataReceived += new DataReceiveHandler(Command_BodyDataReceive);
+                Comm.ReceiveCompleted += new EventHandler(Command_BodyLoaded);
+            }
+            Pop.Connection.SendMessage(Comm);
+            return Comm.IsPriority || !Comm.IsSuccessful;
         }
         /// <summary>メールデータを非同期で削除する。</summary>
         /// <returns>削除を受け付けたかどうか。接続していない場合は<b>False</b>。非同期通信で削除するので削除が失敗した場合はこの値は戻らないので注意する。</returns>
@@ -224,7 +259,7 @@ namespace DRADETEC.Net {
                 return false;
             }
             DeleteCommand Comm = new DeleteCommand(Num, true);
-            Pop.Connection.Set(Comm);
+            Pop.Connection.SendMessage(Comm);
             return true;
         }
     }

@@ -199,10 +199,12 @@ namespace DRADETEC.Net
 			}
 			catch(System.Security.Authentication.AuthenticationException)
 			{
+				this._Session = null;
 				return false;
 			}
 			catch(Exception Ex)
 			{
+				this._Session = null;
 				throw Ex;
 			}
 			
@@ -214,7 +216,7 @@ namespace DRADETEC.Net
 			if( 
 				this._UseEncrypted == AuthenticationProtocols.TLS || 
 				( this._UseEncrypted == AuthenticationProtocols.TryTLS && 
-				Test.IsCommandSupported(TestStls) == false
+				Test.IsCommandSupported(TestStls) == CapabilityCommand.CapabilitySupport.Support
 				)
 			)
 			{
@@ -292,6 +294,35 @@ namespace DRADETEC.Net
 				}
 				this.ReadUidlResult( UidlResult, List.ListResponse);
 				return true;
+			}
+		}
+
+		/// <summary>
+		/// ログオンしてからQUITで切断する（POP before SMTP）
+		/// </summary>
+		/// <returns>ログオンに成功したらtrue</returns>
+		public bool CheckMail()
+		{
+			bool Result = this.Connect();
+			this.Close();
+			return Result;
+		}
+
+		/// <summary>
+		/// QUITを送信してサーバーとの接続を終了する（DELEで削除指定したメールはここで削除される）
+		/// </summary>
+		public void Close()
+		{
+			lock(_Transport)
+			{
+				//接続が非NULLならQUITコマンドを送信して切断する
+				if(this._Session != null)
+				{
+					PopQuitCommand Quit = new PopQuitCommand( this._LogonHandler, false );
+					Quit.Dispose += new EventHandler( this.Document_OnDispose );
+					this._Session.SendMessage( Quit );
+				}
+				this._Connected = false;
 			}
 		}
 

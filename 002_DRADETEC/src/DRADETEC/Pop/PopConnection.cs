@@ -1,5 +1,6 @@
 using System;
 using System.IO;
+using System.Net.Security;
 using System.Net.Sockets;
 using System.Threading;
 using DRADETEC.Net;
@@ -62,6 +63,64 @@ namespace DRADETEC.Pop
 				this._MessageSend( this, o );
 		}
 
+		/// <summary>メッセージ送信</summary>
+		public event MessageSendHandler MessageSend
+		{
+			add { this._MessageSend += value; }
+			remove { this._MessageSend -= value; }
+		}
+
+		/// <summary>メッセージ受信</summary>
+		public event MessageReceiveHandler MessageReceive
+		{
+			add { this._MessageReceive_EX += value; }
+			remove { this._MessageReceive_EX -= value; }
+		}
+
+		/// <summary>送信キューが keepalive 間隔の間空いていた時に発生</summary>
+		public event EventHandler MessageNewEvent
+		{
+			add { this._MessageReceive += value; }
+			remove { this._MessageReceive -= value; }
+		}
+
+		/// <summary>
+		/// 受信したメッセージを配信する
+		/// </summary>
+		/// <param name="o"></param>
+		private void OnMessageReceive( MessageArgs o )
+		{
+			if( this._MessageReceive_EX != null )
+				this._MessageReceive_EX( this, o );
+		}
+
+		/// <summary>
+		/// 送信するコマンドが無い時に、keepalive のきっかけを配信する
+		/// </summary>
+		/// <param name="e"></param>
+		private void OnMessageNewEvent( EventArgs e )
+		{
+			if( this._MessageReceive != null )
+				this._MessageReceive( this, e );
+		}
+
+		/// <summary>
+		/// keepalive間隔（秒）
+		/// </summary>
+		public int KeepAliveInterval
+		{
+			get { return this._KeepAlive; }
+			set { this._KeepAlive = value; }
+		}
+
+		/// <summary>
+		/// 通信が暗号化されているかどうか
+		/// </summary>
+		public bool PipeLine
+		{
+			get { return this._Network is SslStream; }
+		}
+
 		/// <summary>
 		/// 接続待ち時間
 		/// </summary>
@@ -98,6 +157,93 @@ namespace DRADETEC.Pop
 		}
 
 		/// <summary>
+		/// 平文で接続する
+		/// </summary>
+		/// <returns>サーバーの挨拶文</returns>
+		public string Connect()
+		{
+			return this.Connection( false, null );
+		}
+
+		/// <summary>
+		/// 接続時からSSLで接続する
+		/// </summary>
+		/// <param name="Validation">サーバー証明書の検証</param>
+		/// <returns>サーバーの挨拶文</returns>
+		public string SslConnect( RemoteCertificateValidationCallback Validation )
+		{
+			return this.Connection( true, Validation );
+		}
+
+		/// <summary>
+		/// STLSの後、接続中の通信をTLSで暗号化する
+		/// </summary>
+		/// <param name="Validation">サーバー証明書の検証</param>
+		public void TlsConnect( RemoteCertificateValidationCallback Validation )
+		{
+			SslStream Ssl = new SslStream( this._NetworkStream.GetStream(), false, Validation, null );
+			Ssl.AuthenticateAsClient( this._HostName );
+			this._Network = Ssl;
+		}
+
+		/// <summary>
+		/// 接続して送受信のスレッドを開始し、挨拶文を受け取る
+		/// </summary>
+		/// <param name="SslEnable">SSLで接続するならtrue</param>
+		/// <param name="Validation">サーバー証明書の検証</param>
+		/// <returns>サーバーの挨拶文</returns>
+		private string Connection( bool SslEnable, RemoteCertificateValidationCallback Validation )
+		{
+			TcpClient Client = new TcpClient();
+			try
+			{
+				Client.Connect( this._HostName, this._Port );
+				Client.ReceiveTimeout = this._TimeOut * 1000;
+				Client.SendTimeout = this._TimeOut * 1000;
+				this._Network = Client.GetStream();
+				if( SslEnable )
+				{
+					SslStream Ssl = new SslStream( Client.GetStream(), false, Validation, null );
+					//サーバー認証 第1引数は CN(Common Name)を与える。
+					Ssl.AuthenticateAsClient( this._HostName );
+					this._Network = Ssl;
+				}
+			}
+			catch
+			{
+				Client.Close();
+				throw;
+			}
+			this._NetworkStream = Client;
+
+			this._SendThread = new Thread( new ThreadStart( this.SendProcess ) );
+			this._SendThread.IsBackground = true;
+			this._SendThread.Start();
+			this._ReceiveThread = new Thread( new ThreadStart( this.ReceiveProcess ) );
+			this._ReceiveThread.IsBackground = true;
+			this._ReceiveThread.Start();
+
+			ResponseLineCommand Greeting = new ResponseLineCommand();
+			this.SendMessage( Greeting );
+			return Greeting.Response;
+		}
+
+		/// <summary>
+		/// コマンドを送信キューに入れる。優先コマンド（keepaliveのNOOP、非同期の処理）以外は処理が終わるまで待つ
+		/// </summary>
+		/// <param name="Command">送信するコマンド</param>
+		public void SendMessage( PopCommand Command )
+		{
+			lock(this._QueueSendLock)
+			{
+				this._SendQueue.Enqueue( Command );
+				Monitor.PulseAll( this._QueueSendLock );
+			}
+			if( Command.IsPriority == false )
+				this.SendMessage( Command, null );
+		}
+
+		/// <summary>
 		/// セッション終了
 		/// </summary>
 		public void Close()
@@ -131,10 +277,10 @@ namespace DRADETEC.Pop
 					PopEventQueue.PopEvent Temp = Command.EventQueue.Dequeue();
 					switch(Temp.Kind)
 					{
-						case PopEventQueue.PopEvent.PopEventKind.MessageSend:
+						case PopEventQueue.PopEvent.PopEventKind.Sent:
 							this.OnMessageSend(Temp.Args);
 							break;
-						case PopEventQueue.PopEvent.PopEventKind.MessageReceive:
+						case PopEventQueue.PopEvent.PopEventKind.Received:
 							this.OnMessageReceive(Temp.Args);
 							break;
 					}
@@ -211,10 +357,10 @@ namespace DRADETEC.Pop
 					PopEventQueue.PopEvent Temp = this._ReceiveQueue.Dequeue();
 					switch(Temp.Kind)
 					{
-						case PopEventQueue.PopEvent.PopEventKind.MessageSend:
+						case PopEventQueue.PopEvent.PopEventKind.Sent:
 							this.OnMessageSend( Temp.Args );
 							break;
-						case PopEventQueue.PopEvent.PopEventKind.MessageReceive:
+						case PopEventQueue.PopEvent.PopEventKind.Received:
 							this.OnMessageReceive( Temp.Args );
 							break;
 					}
@@ -223,6 +369,28 @@ namespace DRADETEC.Pop
 				//ログがたまってたら、チェックする
 				if( this._MessageLog.HasNewMessages )
 					this._MessageLog.NotifyNewMessage();
+			}
+		}
+
+		/// <summary>
+		/// 受信後処理用
+		/// </summary>
+		/// <param name="o"></param>
+		/// <param name="e"></param>
+		private void AddReceiveEvent( object o, MessageArgs e )
+		{
+			PopCommand Temp = (PopCommand)o;
+			lock(this._QueueReceiveLock)
+			{
+				this._MessageLog.Enqueue( e );
+				if( Temp.IsPriority == true )
+					this._ReceiveQueue.Enqueue(
+						new PopEventQueue.PopEvent( PopEventQueue.PopEvent.PopEventKind.Received, e ) );
+				Monitor.PulseAll( this._QueueReceiveLock );
+			}
+			lock(this._IterlockLock)
+			{
+				Monitor.PulseAll( this._IterlockLock );
 			}
 		}
 
@@ -239,7 +407,7 @@ namespace DRADETEC.Pop
 				this._MessageLog.Enqueue( e );
 				if( Temp.IsPriority == true )
 					this._ReceiveQueue.Enqueue(
-						new PopEventQueue.PopEvent( PopEventQueue.PopEvent.PopEventKind.MessageSend, e ) );
+						new PopEventQueue.PopEvent( PopEventQueue.PopEvent.PopEventKind.Sent, e ) );
 				Monitor.PulseAll( this._QueueReceiveLock );
 			}
 			lock(this._IterlockLock)

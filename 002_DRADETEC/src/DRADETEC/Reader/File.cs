@@ -122,7 +122,7 @@ namespace DRADETEC.Reader
 		{
 			if(_DecodeData == null)
 			{
-				_DecodeData = new MemoryStream(_Encoding.Decode(_EncodeData));
+				_DecodeData = new MemoryStream(_Encoding.CTE2Encoding(_EncodeData));
 				_EncodeData = null;
 			}
 		}

@@ -40,7 +40,7 @@ namespace DRADETEC.Reader
 				MailReader mail = FirstTextPart;
 
 				if ((mail != null) && (mail.MainData != null))
-					return TextDecoder.ez(mail.charset, mail.MainData);
+					return TextDecoder.Decode(mail.charset, mail.MainData, null);
 
 				return String.Empty;
 			}
@@ -270,7 +270,7 @@ namespace DRADETEC.Reader
 
 			//デコード
 			BinaryReader reader = new BinaryReader(source);
-			data = Decoder.Decode(reader.ReadBytes((int)reader.BaseStream.Length));
+			data = Decoder.CTE2Encoding(reader.ReadBytes((int)reader.BaseStream.Length));
 			//charset
 			charset = ct.Charset;
 		}

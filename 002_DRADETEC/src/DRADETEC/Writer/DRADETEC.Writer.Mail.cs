@@ -69,6 +69,7 @@ namespace DRADETEC.Writer {
             //出力結果格納用<see cref="Stream"/>オブジェクトを生成
             MemoryStream DataBuffer = new MemoryStream();
             StreamWriter Writer = new StreamWriter(DataBuffer, Encoding.GetEncoding(DefaultCharset));
+            Writer.NewLine = MailDefaults.NewLine;
             //メールヘッダ部分
             HeaderCollection AssumeHeader = new HeaderCollection();
             foreach (HeaderString HS in HeadersBuf) {
@@ -122,9 +123,10 @@ namespace DRADETEC.Writer {
         /// <returns>生成したDate値</returns>
         private string DateCreate() {
             // 公開日付時刻情報を取得
-            string go = DateTime.Now.ToString("r");
-            //GMTをGMT+0900にする
-            go = go.Replace("GMT", "+0900");
+            DateTime now = DateTime.Now;
+            string go = now.ToString("r");
+            //GMTを実際の時差(+0900など)にする
+            go = go.Replace("GMT", now.ToString("zzz").Replace(":", ""));
             return go;
         }
         internal static string DefaultCharset = "iso-2022-jp";

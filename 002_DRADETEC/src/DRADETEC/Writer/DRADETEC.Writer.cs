@@ -35,6 +35,7 @@ namespace DRADETEC.Writer {
         public Stream GetBodyStream() {
             MemoryStream DataBuffer = new MemoryStream();
             StreamWriter Writer = new StreamWriter(DataBuffer, Encoding.GetEncoding(MailWriter.DefaultCharset));
+            Writer.NewLine = MailDefaults.NewLine;
             //本文開始行を追加
             Writer.WriteLine("This is a multi-part message in MIME format.");
             Writer.Flush();

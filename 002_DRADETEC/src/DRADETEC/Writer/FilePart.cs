@@ -81,7 +81,8 @@ namespace DRADETEC.Writer
 		{
 			System.IO.MemoryStream e = new System.IO.MemoryStream();
 			System.IO.StreamWriter writer = new System.IO.StreamWriter(e, System.Text.Encoding.GetEncoding(MailWriter.DefaultCharset));
-			string work = transfer.Encode(file.Data());
+			writer.NewLine = MailDefaults.NewLine;
+			string work = transfer.Encoding2CTEString(file.Data());
 			writer.WriteLine(work);
 			writer.Flush();
 			e.Position = 0;
@@ -107,6 +108,13 @@ namespace DRADETEC.Writer
 				headers.Add("Content-Transfer-Encoding", transfer.Destination);
 				headers.Add("Content-Disposition", "attachment;" + MailDefaults.FoldingWhitespace + "filename=\"" + name + "\"");
 			}
+		}
+
+		/// <summary>RFC2231形式（filename*=文字セット''%エンコード）のファイル名</summary>
+		string Rfc2231Filename()
+		{
+			ITransferTarget percent = new QuotedPrintableEncoding('%');
+			return "filename*=" + MailDefaults.JisEncodingName + "''" + percent.ByteString2CTE(MailDefaults.JisEncoding.GetBytes(file.FileName));
 		}
 
 		private abstract class FileDataBase

@@ -123,13 +123,13 @@ namespace Mail.Smtp
 		//Command
 		public void ExecuteCommand(SmtpCommand Command)
 		{
-			Command.Send += new MessageSendHandler(Command_Send);
-			Command.Receive += new MessageReceiveHandler(Command_Receive);
+			Command.MessageSend += new MessageSendHandler(Command_Send);
+			Command.MessageReceive += new MessageReceiveHandler(Command_Receive);
 
 			Command.Execute(net, server_timeout);
 
-			Command.Send -= new MessageSendHandler(Command_Send);
-			Command.Receive -= new MessageReceiveHandler(Command_Receive);
+			Command.MessageSend -= new MessageSendHandler(Command_Send);
+			Command.MessageReceive -= new MessageReceiveHandler(Command_Receive);
 		}
 		void Command_Send(object sender, MessageArgs e)
 		{

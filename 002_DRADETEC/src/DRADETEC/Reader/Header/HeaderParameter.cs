@@ -101,7 +101,7 @@ namespace DRADETEC.Reader.Header
 					return s;
 				byte[] DecodeData = System.Text.Encoding.ASCII.GetBytes( mat.Groups[ "DATA" ].Value );
 				ITransferTarget funcObj = new QuotedPrintableEncoding( '%' );
-				byte[] Result = funcObj.Decode( DecodeData );
+				byte[] Result = funcObj.CTE2Encoding( DecodeData );
 				MeStream.Write( Result, 0, Result.Length );
 				if( mat.Groups[ "CODE" ].Value.Length != 0 )
 				{

@@ -281,6 +281,7 @@ namespace DRADETEC.Reader.Header
 
 					case "q":
 						Method = new QuotedPrintableEncoding();
+						Data = Data.Replace('_', ' ');
 						break;
 
 					default:
@@ -291,7 +292,7 @@ namespace DRADETEC.Reader.Header
 				Result += 
 					TextDecoder.Decode(
 						CharSet,
-						Method.Decode(Encoding.ASCII.GetBytes(Data)), 
+						Method.CTE2Encoding(Encoding.ASCII.GetBytes(Data)), 
 						Raw);
 			}
 

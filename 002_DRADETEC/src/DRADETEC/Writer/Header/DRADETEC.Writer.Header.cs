@@ -38,7 +38,7 @@ namespace DRADETEC.Writer.Header {
             //もし行長を超過していたら自動で改行をいれ、２行に分ける
             //この時、他方が半角で他方が全角などの混在している場合は、指定サイズ以下の範囲で分割する
             //新しい改行位置はタブで表現する
-            string FStr = Data.Replace(MailDefaults.FoldingWhitespace, "\t");
+            string FStr = DataBuf.Replace(MailDefaults.FoldingWhitespace, "\t");
             foreach (string Temper in FStr.Split('\t')) {
                 if (0 != Temper.Length) {
                     AryList.AddRange(HeaderEncode(Temper, 72 - NameBuf.Length - 3));
@@ -55,7 +55,7 @@ namespace DRADETEC.Writer.Header {
             //非０の文字数の場合
             if (0 < Text.Length) {
                 //BASE64符号化して=?で挟んだ文字列
-                return "=?" + MailDefaults.JisEncodingName + "?B?" + base64Encoder.ByString(enc.GetBytes(Text)) + "?=";
+                return "=?" + MailDefaults.JisEncodingName + "?B?" + base64Encoder.ByteString2CTE(enc.GetBytes(Text)) + "?=";
             } else {
                 return string.Empty;
             }

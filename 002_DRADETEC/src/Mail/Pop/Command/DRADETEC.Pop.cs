@@ -19,7 +19,7 @@ namespace Mail.Pop.Command {
                 if (Logon.Connection(ReceiveData, out SendData)) {
                     //通信データ送信
                     try {
-                        ReceiveData = Send(SendData, "\r\n");
+                        ReceiveData = Execute(SendData, "\r\n");
                     } catch (DRADETEC.Net.NetworkException) {
                         //通信処理中にエラー発生
                         Successful = true;
@@ -49,7 +49,7 @@ namespace Mail.Pop.Command {
                 NextLine = Logon.Exit(LastSendData, out string SendData);
                 //通信データ送信
                 try {
-                    LastSendData = Send(SendData, "\r\n");
+                    LastSendData = Execute(SendData, "\r\n");
                 } catch (DRADETEC.Net.NetworkException) {
                     Successful = true;
                     break;
@@ -68,7 +68,7 @@ namespace Mail.Pop.Command {
         public PopResetCommand() : base(false, false) {
         }
         protected override void Execute() {
-            string SendData = Send("RSET ", "\r\n");
+            string SendData = Execute("RSET ", "\r\n");
             Successful = !SendData.StartsWith("+OK");
         }
     }
@@ -76,7 +76,7 @@ namespace Mail.Pop.Command {
         public PopNoopCommand() : base(true, false) {
         }
         protected override void Execute() {
-            string SendData = Send("NOOP ", "\r\n");
+            string SendData = Execute("NOOP ", "\r\n");
             Successful = SendData == null;
         }
     }

@@ -26,7 +26,7 @@ namespace Mail.Pop.Command
 		/// </summary>
 		protected override void Execute()
 		{
-			string Response = this.SendMessage(
+			string Response = this.Execute(
 				"DELE " + MailNumber.ToString(), 
 				PopConnection.LineEnd);
 			this.Successful = ( Response.StartsWith("+OK") == false );

@@ -16,6 +16,32 @@ namespace Mail.Pop.Command
 		}
 
 		/// <summary>
+		/// キュー内のイベント数を取得します。
+		/// </summary>
+		public int Count
+		{
+			get{ return this.MessageList.Count; }
+		}
+
+		/// <summary>
+		/// イベントをキューに追加します。
+		/// </summary>
+		/// <param name="e">追加するイベント</param>
+		public void Enqueue( PopEvent e )
+		{
+			this.MessageList.Enqueue( e );
+		}
+
+		/// <summary>
+		/// 先頭のイベントを取り出します。
+		/// </summary>
+		/// <returns>取り出したイベント</returns>
+		public PopEvent Dequeue()
+		{
+			return (PopEvent)this.MessageList.Dequeue();
+		}
+
+		/// <summary>
 		/// 送受信イベントを表すクラス
 		/// </summary>
 		public class PopEvent

@@ -86,7 +86,7 @@ namespace Mail.Pop.Command
 				int readLength;
 				try
 				{
-					readLength = this.BaseStream.Read( readBuffer, 0, readBuffer.Length );
+					readLength = this.Connection.Read( readBuffer, 0, readBuffer.Length );
 				}
 				catch
 				{
@@ -174,7 +174,7 @@ namespace Mail.Pop.Command
 				int readLength;
 				try
 				{
-					readLength = this.BaseStream.Read( readBuffer, 0, readBuffer.Length );
+					readLength = this.Connection.Read( readBuffer, 0, readBuffer.Length );
 				}
 				catch
 				{

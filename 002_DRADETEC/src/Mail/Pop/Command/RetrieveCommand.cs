@@ -10,7 +10,7 @@ namespace Mail.Pop.Command
 
 		protected override void Execute()
 		{
-			TransmitSinglelineMessage("RETR " + InitialBufferSize.ToString(), null);
+			Execute("RETR " + InitialBufferSize.ToString(), null);
 			Successful = !ReceiveBody();
 		}
 

@@ -19,7 +19,7 @@ namespace Mail.Pop.Command
 		/// </summary>
 		protected override void Execute()
 		{
-			string res = this.SendCommand( "STLS ", "\r\n" );
+			string res = this.Execute( "STLS ", "\r\n" );
 			this.Successful = !res.StartsWith( "+OK" );
 		}
 	}

@@ -13,28 +13,28 @@ namespace Mail.Smtp.Command {
         protected override bool Execute() {
             //「DATA」コマンドを送信
             if (!Send("DATA")) {
-                error = new CommandResult(session, string.Empty, "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
+                error = new SmtpException2(session, string.Empty, "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
                 return false;
             }
             //応答コードを取得
-            ReplyCode Code = session.Response;
+            ReplyCode Code = session.LastReplyCode;
             //取得した応答コードの値が354(本文の送信を許容)以外の時
             if (Code != ReplyCode.StartMailInput) {
-                error = new CommandResult(session, string.Empty, "ヘッダーデータの送信に失敗しました。");
+                error = new SmtpException2(session, string.Empty, "ヘッダーデータの送信に失敗しました。");
                 return false;
             }
             //本文データの送信を実行
             if (!Send(MessageCreate(SendData))) {
-                error = new CommandResult(session, string.Empty, "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
+                error = new SmtpException2(session, string.Empty, "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
                 return false;
             }
-            session.GetMethod();
+            session.Reset();
             base.Send((string)null);
             //応答コードを取得
-            Code = session.Response;
+            Code = session.LastReplyCode;
             //取得した応答コードの値が250(メールの終わりを許容)以外の時
-            if (Code != ReplyCode.RequestedActionOk) {
-                error = new CommandResult(session, string.Empty, "本文の送信に失敗しました。");
+            if (Code != ReplyCode.Ok) {
+                error = new SmtpException2(session, string.Empty, "本文の送信に失敗しました。");
                 return false;
             }
             return true;
@@ -207,13 +207,69 @@ namespace DRADETEC.Net {
             MaxMailSizeBuf = 0;
             RequireSTARTTLSBuf = false;
         }
+        /// <summary>SMTPサーバーに接続し、EHLOとログオンを行う</summary>
+        /// <returns>接続とログオンに成功した時はtrue、失敗した時は接続を閉じてfalse</returns>
+        public bool Connect() {
+            SmtpBase = new SmtpConnection(HostNameBuf, PortBuf, TimeOutIntervalBuf, MessageLogBuf);
+            SmtpBase.MessageSent += new MessageSendHandler(SmtpBase_MessageSend);
+            SmtpBase.MessageReceived += new MessageReceiveHandler(SmtpBase_MessageReceive);
+            try {
+                System.Net.Security.RemoteCertificateValidationCallback Trust = new System.Net.Security.RemoteCertificateValidationCallback(TrustReceive);
+                string Greeting = AuthenticationProtocolBuf == AuthenticationProtocols.SSL ? SmtpBase.ConnectSecure(Trust) : SmtpBase.Connect();
+                SmtpBodyBuf.Initialize();
+                EhloCommand Ehlo = new EhloCommand(SmtpBodyBuf, Greeting);
+                SmtpBase.ExecuteCommand(Ehlo);
+                //TLSはSTARTTLS必須、TryTLSはサーバーが対応している時のみSTARTTLSを行い、EHLOからやり直す
+                RequireSTARTTLSBuf = AuthenticationProtocolBuf == AuthenticationProtocols.TLS || (AuthenticationProtocolBuf == AuthenticationProtocols.TryTLS && Ehlo.SupportsStartTls);
+                if (RequireSTARTTLSBuf) {
+                    SmtpBase.ExecuteCommand(new StartTlsCommand());
+                    SmtpBase.UpgradeToSsl(Trust);
+                    Ehlo = new EhloCommand(SmtpBodyBuf, Greeting);
+                    SmtpBase.ExecuteCommand(Ehlo);
+                }
+                SmtpBase.ExecuteCommand(new EhloCommand2(SmtpBodyBuf, Ehlo));
+                MaxMailSizeBuf = Ehlo.MaxSize;
+                return true;
+            } catch {
+                //失敗時は接続を閉じる（QUITが通らなくても切断する）
+                try {
+                    Close();
+                } catch {
+                }
+                return false;
+            }
+        }
+        /// <summary>メールを送信する。失敗した時はRSETで取り消して例外をスローする</summary>
+        /// <param name="Mail">送信するメール</param>
+        public void SendMail(IMailWriter Mail) {
+            //メールデータはここで一度に取り出す（呼び出し元は戻った直後に添付ファイルを削除する）
+            MemoryStream Data = new MemoryStream();
+            Mail.GetData().CopyTo(Data);
+            Data.Position = 0;
+            if (Data.Length > MaxMailSizeBuf) {
+                throw new SmtpException2(ReplyCode.LocalError, "メールサイズがサーバーの上限(" + MaxMailSizeBuf + "バイト)を超えています。");
+            }
+            try {
+                SmtpBase.ExecuteCommand(new MailFromCommand(Mail.FromAddress));
+                foreach (string Address in Mail.ToAddressList) {
+                    SmtpBase.ExecuteCommand(new RecipientCommand(Address));
+                }
+                SmtpBase.ExecuteCommand(new DataCommand(Data));
+            } catch {
+                SmtpBase.ExecuteCommand(new ResetCommand());
+                throw;
+            }
+        }
         public void Close() {
             //接続が非NULLならQUITコマンドを送信し、切断してNULLにする
             if (SmtpBase != null) {
-                QuitCommand Comm = new QuitCommand();
-                SmtpBase.ExecuteCommand((SmtpCommand)Comm);
-                SmtpBase.Disconnect();
-                SmtpBase = null;
+                try {
+                    QuitCommand Comm = new QuitCommand();
+                    SmtpBase.ExecuteCommand((SmtpCommand)Comm);
+                } finally {
+                    SmtpBase.Disconnect();
+                    SmtpBase = null;
+                }
             }
             MaxMailSizeBuf = 0;
         }

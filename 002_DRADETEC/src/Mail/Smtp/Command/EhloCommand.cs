@@ -29,7 +29,7 @@ namespace Mail.Smtp.Command
 		{
 			get
 			{
-				return(session.LastResponse);
+				return(session.Transcript);
 			}
 		}
 
@@ -47,7 +47,7 @@ namespace Mail.Smtp.Command
 				return(false);
 			}
 			
-			SetMaxSize(session.LastResponse);
+			SetMaxSize(session.Transcript);
 
 			return(true);
 		}
@@ -61,7 +61,7 @@ namespace Mail.Smtp.Command
 			}
 			string send = logon.Greeting(greeting);
 			
-			return(send == null || Execute(send));
+			return(send == null || Send(send));
 		}
 
 		private void SetMaxSize(string s)

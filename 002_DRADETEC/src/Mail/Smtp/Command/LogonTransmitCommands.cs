@@ -14,14 +14,14 @@ namespace Mail.Smtp.Command
 		{
 			string stamp = null;
 
-			if (TransmitWaitRecive(""))
+			if (Send(""))
 			{
-				stamp = session.Respone;
+				stamp = session.Transcript;
 			}
 			else
 			{
 				error =
-					new CommandResult(session,
+					new SmtpException2(session,
 									 String.Empty,
 									 "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
 				return false;
@@ -44,10 +44,73 @@ namespace Mail.Smtp.Command
 		static Regex CommandsPattern = new Regex(COMMAND_SEARCH_PATTERN, RegexOptions.Compiled);
 		static Regex STARTTLSPattern = new Regex(STARTTLS_SEARCH_PATTERN, RegexOptions.Compiled);
 		readonly ISmtpLogon Logon;
+		readonly EhloCommand Commands;
 		public EhloCommand2(ISmtpLogon Logon, EhloCommand Commands)
 		{
 			this.Logon = Logon;
 			this.Commands = Commands;
+		}
+
+		protected override bool Execute()
+		{
+			// EHLOの応答から始め、ログオン方式が求める限り送受信する
+			string response = Commands.Response;
+			string send, log;
+			while (Logon.Connection(response, out send, out log))
+			{
+				// 応答は1往復ごとに読み直す
+				session.Reset();
+				if (!Send(send))
+				{
+					error =
+						new SmtpException2(session,
+										 String.Empty,
+										 "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
+					return false;
+				}
+				response = session.Transcript;
+			}
+
+			if (!Logon.Logon)
+			{
+				error =
+					new SmtpException2(session,
+									 String.Empty,
+									 "認証に失敗しました。");
+				return false;
+			}
+
+			return true;
+		}
+	}
+
+	class StartTlsCommand : SmtpCommand
+	{
+		public StartTlsCommand()
+		{
+		}
+
+		protected override bool Execute()
+		{
+			if (!Send("STARTTLS"))
+			{
+				error =
+					new SmtpException2(session,
+									 String.Empty,
+									 "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
+				return false;
+			}
+
+			if (session.LastReplyCode != ReplyCode.ServiceReady)
+			{
+				error =
+					new SmtpException2(session,
+									 String.Empty,
+									 "STARTTLSを開始できませんでした。");
+				return false;
+			}
+
+			return true;
 		}
 	}
 
@@ -59,21 +122,21 @@ namespace Mail.Smtp.Command
 
 		protected override bool Execute()
 		{
-			if (!TransmitWaitRecive("RSET"))
+			if (!Send("RSET"))
 			{
 				error =
-					new CommandResult(session,
+					new SmtpException2(session,
 									 String.Empty,
 									 "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
 				return false;
 			}
 
-			ReplyCode respone = session.ResponeCode;
+			ReplyCode respone = session.LastReplyCode;
 
-			if (respone != ReplyCode.OperationSuccess_250)
+			if (respone != ReplyCode.Ok)
 			{
 				error =
-					new CommandResult(session,
+					new SmtpException2(session,
 									 String.Empty,
 									 "通信を初期化できませんでした。");
 				return false;
@@ -94,21 +157,21 @@ namespace Mail.Smtp.Command
 
 		protected override bool Execute()
 		{
-			if (!TransmitWaitRecive("MAIL FROM: <" + Address + ">"))
+			if (!Send("MAIL FROM: <" + Address + ">"))
 			{
 				error =
-					new CommandResult(session,
+					new SmtpException2(session,
 									 String.Empty,
 									 "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
 				return false;
 			}
 
-			ReplyCode respone = session.ResponeCode;
+			ReplyCode respone = session.LastReplyCode;
 
-			if (respone != ReplyCode.OperationSuccess_250)
+			if (respone != ReplyCode.Ok)
 			{
 				error =
-					new CommandResult(session,
+					new SmtpException2(session,
 									 String.Empty,
 									 "差出人登録に失敗しました。");
 				return false;

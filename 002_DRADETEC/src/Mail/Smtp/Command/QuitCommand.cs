@@ -20,7 +20,7 @@ namespace Mail.Smtp.Command
 		{
 			string res = null;
 
-			if( this.SendCommand( "QUIT" ) )
+			if( this.Send( "QUIT" ) )
 			{
 				res = this.session.Transcript;
 			}

@@ -20,12 +20,12 @@ namespace Mail.Smtp.Command
 
 		protected override bool Execute()
 		{
-			if(base.Execute(null))
+			if(Send((string)null))
 			{
-				data = session.LastResponse;
+				data = session.Transcript;
 				return(data !=null );
 			}
-			error = new CommandResult(session , "" , "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
+			error = new SmtpException2(session , "" , "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。");
 			return(false);
 		}
 	}

@@ -28,14 +28,14 @@ namespace Mail.Smtp.Command
 		{
 			string address = ( this.mArriveMailAddress ?? string.Empty ).Replace( "\r", string.Empty ).Replace( "\n", string.Empty );
 
-			if( this.SendCommand( "RCPT TO: <" + address + ">" ) == false )
+			if( this.Send( "RCPT TO: <" + address + ">" ) == false )
 			{
 				this.error= new SmtpException2( this.session, string.Empty, "サーバーからのレスポンスがありませんでした。\r\n通信はタイムアウトしました。" );
 				return false;
 			}
 
 			ReplyCode code	= this.session.LastReplyCode;
-			if( code != ReplyCode.MAIL_OK )
+			if( code != ReplyCode.Ok )
 			{
 				this.error= new SmtpException2( this.session, string.Empty, "あて先登録に失敗しました。" );
 				return false;

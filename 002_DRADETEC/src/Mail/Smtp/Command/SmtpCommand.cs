@@ -10,8 +10,8 @@ namespace Mail.Smtp.Command
 	{
 		const string CRLF = "\r\n";
 
-		DRADETEC.Net.MessageReceiveHandler	MessageReceive;
-		DRADETEC.Net.MessageSendHandler		MessageSend;
+		public event DRADETEC.Net.MessageReceiveHandler	MessageReceive;
+		public event DRADETEC.Net.MessageSendHandler		MessageSend;
 		System.EventHandler onSessionClose;
 
 		System.IO.Stream				Connection;
@@ -32,6 +32,65 @@ namespace Mail.Smtp.Command
 			{
 				this.MessageSend( this, e );
 			}
+		}
+
+		protected void OnMessageReceive( DRADETEC.Net.MessageArgs e )
+		{
+			if( this.MessageReceive != null )
+			{
+				this.MessageReceive( this, e );
+			}
+		}
+
+		/// <summary>
+		/// ストリームとタイムアウト値を受け取ってコマンドを実行する。失敗時は例外を投げる
+		/// </summary>
+		public void Execute( Stream Connection, int Timeout )
+		{
+			this.Connection	= Connection;
+			this.mTimeout	= Timeout;
+
+			if( this.Execute() == false )
+			{
+				this.isDone	= true;
+				throw this.error ?? new SmtpException2( this.session, string.Empty );
+			}
+		}
+
+		/// <summary>
+		/// 1行をCRLF付きで送信し、完結した応答を待つ。null/空文字は待つだけ
+		/// </summary>
+		protected bool Send( string command )
+		{
+			if( string.IsNullOrEmpty( command ) )
+			{
+				return this.Send( (byte[])null );
+			}
+
+			return this.Send( Encoding.GetEncoding( 50220 ).GetBytes( command + CRLF ) );
+		}
+
+		/// <summary>
+		/// データをそのまま送信し、完結した応答を待つ。null/空配列は待つだけ
+		/// </summary>
+		protected bool Send( byte[] data )
+		{
+			if( data != null && 0 < data.Length )
+			{
+				try
+				{
+					Connection.Write( data, 0, data.Length );
+					Connection.Flush();
+				}
+				catch
+				{
+					return false;
+				}
+
+				this.RaiseMessage( new DRADETEC.Net.MessageArgs( Encoding.GetEncoding( 50220 ).GetString( data ), DRADETEC.Net.MessageTypes.Send ) );
+			}
+
+			return this.CheckMessage();
 		}
 
 		public bool Ready

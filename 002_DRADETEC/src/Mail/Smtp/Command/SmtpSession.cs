@@ -169,6 +169,16 @@ namespace Mail.Smtp.Command
 			{
 				this.ReplyNumber = code;
 			}
+
+			public string Message
+			{
+				get{ return this.mMessage; }
+			}
+
+			public void AddMessage( string msg )
+			{
+				this.mMessage += msg;
+			}
 		}
 	}
 }
