@@ -88,19 +88,25 @@ start() {
 		  }
 		}
 	EOF
+	: >"$ROOT/smtpd.log"
+	: >"$ROOT/dovecot.log"
 	setsid /usr/bin/python3 "$HERE/smtpd.py" "$ROOT" >>"$ROOT/smtpd.log" 2>&1 </dev/null &
 	echo $! >"$ROOT/smtpd.pid"
-	dovecot -c "$ROOT/dovecot.conf" >>"$ROOT/dovecot.log" 2>&1 </dev/null
+	dovecot -c "$ROOT/dovecot.conf" >>"$ROOT/dovecot.log" 2>&1 </dev/null || { fail "dovecot did not start"; return 1; }
+	left=$PORTS
 	for i in $(seq 100); do
-		up=0
-		for p in $PORTS; do port_open "$p" && up=$((up + 1)); done
-		[ $up = 4 ] && { echo "mail-servers: up (SMTP 2525/2465, POP3 2110/2995, Maildirs in $ROOT/maildir)"; return 0; }
+		for p in $left; do port_open "$p" && left=${left/$p/}; done
+		[ -z "${left// /}" ] && { echo "mail-servers: up (SMTP 2525/2465, POP3 2110/2995, Maildirs in $ROOT/maildir)"; return 0; }
 		sleep 0.2
 	done
-	echo "mail-servers: not all of ports $PORTS came up within 20 s" >&2
+	fail "port(s) $(echo $left) did not come up within 20 s"
+	return 1
+}
+
+fail() {
+	echo "mail-servers: $1" >&2
 	tail -n 20 "$ROOT/smtpd.log" "$ROOT/dovecot.log" >&2
 	stop
-	return 1
 }
 
 case "${1:-}" in

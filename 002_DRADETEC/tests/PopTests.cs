@@ -91,7 +91,7 @@ namespace DRADETEC.Tests
 			mail.FromAddress = AliceAddress;
 			mail.Headers.Add("From", AliceAddress);
 			mail.Headers.Add("To", BobAddress);
-			mail.Headers.Add("Subject", "受信テスト " + marker);
+			mail.Headers.Add("Subject", "受信テスト");
 			mail.ToAddressList.Add(BobAddress);
 			mail.MainPart = new MultiPart(new TextPart("こんにちは\r\n." + marker), new FilePart(attachment, "data.bin"));
 			return mail;
@@ -110,15 +110,16 @@ namespace DRADETEC.Tests
 				smtp.SendMail(Mail(marker, attachment));
 				smtp.Close();
 				string file = Assert.Single(Files(Bob, marker));
+				long length = new FileInfo(file).Length;
 
 				PopClient pop = Client(new BasicPopLogon(Bob, BobPassword), TestServer.Pop, AuthenticationProtocols.None, false);
 				Assert.True(pop.Connect());
 				MailData mail = pop.MailDatas.Single(m => m.UID == Path.GetFileName(file).Split(':')[0]);
-				Assert.Equal(new FileInfo(file).Length, mail.Length);
+				Assert.Equal(length, mail.Length);
 				Assert.True(mail.LoadBody());
 
 				MailReader reader = new MailReader(mail.DataStream, false);
-				Assert.Equal("受信テスト " + marker, reader.HeaderCollection["Subject"]);
+				Assert.Equal("受信テスト", reader.HeaderCollection["Subject"]);
 				Assert.Equal("こんにちは\r\n." + marker, reader.MainText);
 				Assert.Equal("data.bin", reader.FileCollection[0].FileName);
 				Assert.Equal(attachment, reader.FileCollection[0].GetData(0, reader.FileCollection[0].FileSize));
