@@ -57,13 +57,19 @@ namespace DRADETEC.Tests
 			string subject = "【ご案内】添付ファイル付きの長い件名を折り返して送ります（第３四半期の売上報告書）";
 			mail.Headers.Add("From", "山田 太郎 <yamada@example.jp>");
 			mail.Headers.Add("Subject", subject);
+			// エンコードワードの後で折り返した英数字の前の空白も残る
+			string comment = "受信テスト " + Guid.NewGuid().ToString("N");
+			mail.Headers.Add("Comments", comment);
 
 			string raw = Encoding.ASCII.GetString(mail.ToArray());
 			Assert.Contains("Subject: =?iso-2022-jp?B?", raw);
 			Assert.Contains("\r\n\t=?iso-2022-jp?B?", raw);
+			Assert.Contains("?=\r\n\t " + comment.Substring(6), raw);
 
 			MailReader reader = new MailReader(new MemoryStream(Encoding.ASCII.GetBytes(raw)), false);
 			Assert.Equal(subject, reader.HeaderCollection["Subject"]);
+			Assert.Equal(comment, reader.HeaderCollection["Comments"]);
+			Assert.Equal("受信テスト受信テスト", DRADETEC.Reader.Header.HeaderString.HeaderDecode("=?iso-2022-jp?B?GyRCPHU/LiVGJTklSBsoQg==?= \t =?iso-2022-jp?B?GyRCPHU/LiVGJTklSBsoQg==?="));
 			Assert.Equal("山田 太郎 <yamada@example.jp>", reader.HeaderCollection["From"]);
 			Assert.Matches("^<[^@]+@[^>]+>$", reader.HeaderCollection["Message-ID"]);
 			DRADETEC.Reader.Header.DateTime date = new DRADETEC.Reader.Header.DateTime(reader);

@@ -189,7 +189,7 @@ namespace DRADETEC.Reader.Header
 			_HeaderData = new string[_HeaderData.Length + 1];
 			Temp.CopyTo(_HeaderData,0);
 			_HeaderData[_HeaderData.Length-1] =
-				Source.TrimStart(new char[] {' ','\t'});
+				Source;
 		}
 
 		/// <summary>
@@ -235,6 +235,8 @@ namespace DRADETEC.Reader.Header
 		public static string HeaderDecode(string Source, string DecodeCharset)
 		{
 			string Result = string.Empty;
+			//隣り合うエンコードワードの間の空白は無視する（RFC2047）
+			Source = Regex.Replace(Source, MatchCharset + "[ \t]+(?=" + MatchCharset + ")", "$1");
 
 			foreach(string Raw in MatchCharset.Split(Source))
 			{
