@@ -111,6 +111,8 @@ Partial Public Class MainForm
                 ' On first run the folder is created and the current license list is written, so
                 ' LicenseList.xml exists for later loads.
                 Me.txtSettingPath.Text = IO.Path.Combine(System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData), "daldezo\MailAttachBooster")
+                ' The box's tab is not shown yet, so (under Mono) its binding does not hand the path on to the setting.
+                My.Settings.MainForm_txtSettingPath_Text = Me.txtSettingPath.Text
                 IO.Directory.CreateDirectory(Me.txtSettingPath.Text)
                 Me.MyDBDataSet.LicenseList.WriteXml(IO.Path.Combine(Me.txtSettingPath.Text, "LicenseList.xml"))
             End If

@@ -20,7 +20,7 @@ Partial Public Class MainForm
     Private Sub btnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExport.Click
         Try
             Dim newFilePath As String
-            newFilePath = Path.Combine(txtExportPath.Text, "" & Format(Now, "yyyyMMddhhmmss") & "SendList.txt")
+            newFilePath = Path.Combine(txtExportPath.Text, "" & Format(Now, "yyyyMMddHHmmss") & "SendList.txt")
             If Me.ExportTabFile(MyDBDataSet.SendList, newFilePath) Then
                 MessageBox.Show(newFilePath & "に送信リストを出力しました。")
             Else
@@ -60,7 +60,7 @@ Partial Public Class MainForm
     Private Sub ExportSendList()
         Try
             Dim dt As MyDBDataSet.SendListDataTable = MyDBDataSet.SendList
-            Dim newFilePath As String = Path.Combine(txtExportPath.Text, "" & Format(Now, "yyyyMMddhhmmss") & "SendList.txt")
+            Dim newFilePath As String = Path.Combine(txtExportPath.Text, "" & Format(Now, "yyyyMMddHHmmss") & "SendList.txt")
             Using exportStream As New StreamWriter(newFilePath, False, Encoding.GetEncoding(932))
                 For Each ds As DataColumn In dt.Columns
                     exportStream.Write(ds.ColumnName & vbTab)
@@ -208,7 +208,7 @@ Partial Public Class MainForm
                     Else
                         Dim dr As MyDBDataSet.SendListRow = DirectCast(SendList.NewRow, MyDBDataSet.SendListRow)
                         For Each k As String In keyhash.Keys
-                            dr.Item(k) = line(CInt(keyhash(k))).Replace(vbLf, vbCrLf)
+                            If line(CInt(keyhash(k))) <> "" Then dr.Item(k) = line(CInt(keyhash(k))).Replace(vbLf, vbCrLf)
                         Next
                         SendList.Rows.Add(dr)
                     End If
