@@ -259,6 +259,13 @@ Partial Public Class MainForm
                 End If
             End If
 
+            'Reply-Toを設定
+            If Not dr.IsReplyToNull() Then
+                mailwriter.Headers.Add("Reply-To", dr.ReplyTo)
+            ElseIf Me.txtReplyTo.Text <> "" Then
+                mailwriter.Headers.Add("Reply-To", Me.txtReplyTo.Text)
+            End If
+
             'Toを設定
             If dr.Is_ToNull() Then
                 Me.AddTo(mailwriter, Me.txtTo.Text)

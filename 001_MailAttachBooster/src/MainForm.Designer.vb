@@ -1211,7 +1211,6 @@ Partial Class MainForm
         '
         Me.chkPopSSL.AutoSize = True
         Me.chkPopSSL.Checked = My.MySettings.Default.MainForm_chkPopSSL
-        Me.chkPopSSL.CheckState = System.Windows.Forms.CheckState.Checked
         Me.chkPopSSL.DataBindings.Add(New System.Windows.Forms.Binding("Checked", My.MySettings.Default, "MainForm_chkPopSSL", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.chkPopSSL.Location = New System.Drawing.Point(114, 45)
         Me.chkPopSSL.Name = "chkPopSSL"

@@ -3,6 +3,20 @@
 ''' </summary>
 Public Class StartTests
 
+    ''' <summary>No settings and no setting folder yet, as before a first start.</summary>
+    Friend Shared Sub FirstStart()
+        If IO.Directory.Exists(TestHome.Use()) Then IO.Directory.Delete(TestHome.Use(), True)
+        MailAttachBooster.My.MySettings.Default.Reload()
+    End Sub
+
+    ''' <summary>A start on the saved settings; nothing is asked on the way.</summary>
+    Friend Shared Function Start() As MainForm
+        MailAttachBooster.My.MySettings.Default.Reload()
+        Dim form As New MainForm()
+        Assert.Empty(FormDriver.Answer(AddressOf form.Show))
+        Return form
+    End Function
+
     <Fact>
     Public Sub LoadJoinsThePackBoxes()
         TestHome.Use()
@@ -19,27 +33,39 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' P8: the next start finds the never-edited SMTP defaults and, through the setting folder
-    ''' kept in the settings, the licence list the last close wrote.
+    ''' P1 + P8: the first start makes the setting folder and its list; the never-edited defaults
+    ''' survive a close; what was typed, the window's place and size survive ファイル→閉じる.
     ''' </summary>
     <Fact>
-    Public Sub RestartKeepsDefaultsAndLicenceList()
-        TestHome.Use()
-        Using first As New MainForm()
-            first.Show()
-            Application.DoEvents()
-            first.MyDBDataSet.LicenseList.AddLicenseListRow("example.org", "not-a-code", Now, Now, "pc", "user")
-            first.Close()
+    Public Sub RestartKeepsDefaultsAndTypedSettings()
+        FirstStart()
+        Using form As MainForm = Start()
+            Assert.True(IO.File.Exists(IO.Path.Combine(form.txtSettingPath.Text, "LicenseList.xml")))
+            form.Close()
         End Using
-        MailAttachBooster.My.MySettings.Default.Reload()
-        Using second As New MainForm()
-            second.Show()
-            Application.DoEvents()
-            Assert.Equal("smtp.gmail.com", second.txtSmtpServer.Text)
-            Assert.Equal("465", second.txtSmtpPort.Text)
-            Assert.Equal("PLAIN", second.cboSmtpAuth.Text)
-            Assert.Equal(1, second.MyDBDataSet.LicenseList.Count)
-            second.Close()
+        Dim folder As String = IO.Directory.CreateDirectory(IO.Path.Combine(TestHome.Use(), "chosen")).FullName
+        Using form As MainForm = Start()
+            Assert.Equal({"smtp.gmail.com", "465", "PLAIN", "pop.gmail.com", "995"}, {form.txtSmtpServer.Text, form.txtSmtpPort.Text, form.cboSmtpAuth.Text, form.txtPopServer.Text, form.txtPopPort.Text})
+            form.txtSmtpServer.Text = "127.0.0.1" : form.txtSmtpPort.Text = "2525" : form.chkSmtpSSL.Checked = False
+            form.cboSmtpAuth.Text = "POP before SMTP" : form.txtSmtpAccount.Text = "alice"
+            form.txtPopServer.Text = "localhost" : form.txtPopPort.Text = "2110"
+            FormDriver.Answer(Sub() form.chkPopSSL.Checked = False, DialogResult.No)
+            form.txtImportPath.Text = TestHome.Use() : form.txtExportPath.Text = folder
+            form.TabControl1.SelectedTab = form.TabPage6
+            form.txtSettingPath.Text = folder
+            form.Bounds = New Drawing.Rectangle(33, 44, 900, 700)
+            form.menu_MainForm_Close.PerformClick()
+            Assert.True(form.IsDisposed)
         End Using
+        Assert.True(IO.File.Exists(IO.Path.Combine(folder, "LicenseList.xml")))
+        Using form As MainForm = Start()
+            Assert.Equal({"127.0.0.1", "2525", "False", "POP before SMTP", "alice", "localhost", "2110", "False", TestHome.Use(), folder, folder},
+                         {form.txtSmtpServer.Text, form.txtSmtpPort.Text, form.chkSmtpSSL.Checked.ToString(), form.cboSmtpAuth.Text, form.txtSmtpAccount.Text, form.txtPopServer.Text, form.txtPopPort.Text, form.chkPopSSL.Checked.ToString(), form.txtImportPath.Text, form.txtExportPath.Text, form.txtSettingPath.Text})
+            Assert.Equal(New Drawing.Rectangle(33, 44, 900, 700), form.Bounds)
+            Assert.Equal(FormWindowState.Normal, form.WindowState)
+            Assert.True(form.grpPop.Enabled)
+            form.Close()
+        End Using
+        FirstStart()
     End Sub
 End Class
