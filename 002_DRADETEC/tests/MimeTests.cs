@@ -89,6 +89,14 @@ namespace DRADETEC.Tests
 			Assert.Equal(string.Empty, reader.MainText);
 		}
 
+		[Fact]
+		public void Headers_OtherCharset_IsLabelledWithIt()
+		{
+			string[] words = DRADETEC.Writer.Header.HeaderString.HeaderEncode("日本語の件名", 70, "utf-8");
+			Assert.StartsWith("=?utf-8?B?", words[0]);
+			Assert.Equal("日本語の件名", DRADETEC.Reader.Header.HeaderString.HeaderDecode(string.Join(" ", words)));
+		}
+
 		// ---- 本文 ----
 
 		[Theory]
@@ -134,6 +142,17 @@ namespace DRADETEC.Tests
 		}
 
 		// ---- 他のプログラムが作ったメール（Python の email パッケージで作成） ----
+
+		[Fact]
+		public void Reader_LineOver10240Bytes_AndQuotedPrintableEndingInHalfEscape()
+		{
+			string longLine = new string('x', 30000);
+			string raw = "Content-Type: multipart/mixed; boundary=\"b\"\r\n\r\n--b\r\nContent-Type: text/plain\r\n\r\n" + longLine
+				+ "\r\n--b\r\nContent-Type: text/plain\r\nContent-Transfer-Encoding: quoted-printable\r\n\r\nabc=3Dd=4\r\n--b--\r\n";
+			MailReader reader = new MailReader(new MemoryStream(Encoding.ASCII.GetBytes(raw)), false);
+			Assert.Equal(longLine, reader.PartCollection[0].MainText);
+			Assert.Equal("abc=d", reader.PartCollection[1].MainText);
+		}
 
 		[Fact]
 		public void ForeignMail_EncodedWordsBodiesNestedPartsAndFileSave()

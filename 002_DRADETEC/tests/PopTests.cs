@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.IO;
 using System.Linq;
 using System.Net;
+using System.Net.Sockets;
 using System.Text;
 using System.Threading;
 using System.Threading.Tasks;
@@ -218,6 +219,75 @@ namespace DRADETEC.Tests
 				AssertDirections();
 			}
 			finally { Cleanup(Alice, marker); }
+		}
+
+		[Fact]
+		public void AsyncLoadsQueuedBeforeClose_AllRunBeforeQuit_EveryHandlerCalled()
+		{
+			string marker = Guid.NewGuid().ToString("N");
+			byte[] data;
+			string uid = Put(Alice, marker, out data);
+			try
+			{
+				PopClient pop = Client(new BasicPopLogon(Alice, AlicePassword), TestServer.Pop, AuthenticationProtocols.None, false);
+				Assert.True(pop.Connect());
+				MailData mail = pop.MailDatas.Single(m => m.UID == uid);
+				CountdownEvent loaded = new CountdownEvent(6), read = new CountdownEvent(2);
+				mail.BodyLoaded += (s, e) => { if (!((DataLoadedArgs)e).Error) loaded.Signal(); };
+				mail.BodyLoaded += (s, e) => { if (!((DataLoadedArgs)e).Error) loaded.Signal(); };
+				mail.BodyDataReceive += (s, e) => { if (e.ReadLength == data.Length && !read.IsSet) read.Signal(); };
+				mail.BodyDataReceive += (s, e) => { if (e.ReadLength == data.Length && !read.IsSet) read.Signal(); };
+				for (int i = 0; i < 3; i++) Assert.True(mail.LoadBodyAnsync());
+				pop.Close();
+				Assert.True(loaded.Wait(10000) && read.Wait(10000));
+				Assert.Equal(3, Sent.Count(m => m.StartsWith("RETR ")));
+				Assert.StartsWith("QUIT", Sent.Last());
+			}
+			finally { Cleanup(Alice, marker); }
+		}
+
+		[Fact]
+		public void ConnectFailed_NextConnectConnects()
+		{
+			bool accept = false;
+			PopClient pop = new PopClient(new BasicPopLogon(Bob, BobPassword), Host, TestServer.Pop);
+			pop.AuthenticationProtocol = AuthenticationProtocols.TLS;
+			pop.CertificateValidation += (s, e) => e.Cancel = !accept;
+			Within(30, () =>
+			{
+				Assert.False(pop.Connect());
+				accept = true;
+				Assert.True(pop.Connect());
+				pop.Close();
+			});
+		}
+
+		/// <summary>RETR の途中でサーバーが切断すると、待ち続けずに失敗を返す（127.0.0.1 の小さな POP サーバーが相手）</summary>
+		[Fact]
+		public void ServerClosesDuringRetr_LoadBodyFails()
+		{
+			TcpListener listener = new TcpListener(IPAddress.Loopback, 0);
+			listener.Start();
+			Task.Run(() =>
+			{
+				using (TcpClient client = listener.AcceptTcpClient())
+				{
+					NetworkStream stream = client.GetStream();
+					StreamReader reader = new StreamReader(stream, Encoding.ASCII);
+					Action<string> write = text => { byte[] b = Encoding.ASCII.GetBytes(text); stream.Write(b, 0, b.Length); };
+					write("+OK ready\r\n");
+					for (string line; (line = reader.ReadLine()) != null && !line.StartsWith("RETR"); )
+						write(line == "LIST" ? "+OK\r\n1 100\r\n.\r\n" : line == "UIDL" ? "+OK\r\n1 a\r\n.\r\n" : line == "CAPA" ? "-ERR\r\n" : "+OK\r\n");
+					write("+OK\r\npart of the mail");
+				}
+			});
+			PopClient pop = new PopClient(new BasicPopLogon(Bob, BobPassword), Host, ((IPEndPoint)listener.LocalEndpoint).Port);
+			Within(30, () =>
+			{
+				Assert.True(pop.Connect());
+				Assert.False(pop.MailDatas[0].LoadBody());
+			});
+			listener.Stop();
 		}
 
 		[Theory]

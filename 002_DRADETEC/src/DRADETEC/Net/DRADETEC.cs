@@ -37,7 +37,8 @@ namespace DRADETEC.Net {
         protected virtual void OnHeaderDataReceive(DataReceiveArgs e) {
             if (HeaderDataReceiveBuf != null) {
                 if (EventFire) {
-                    HeaderDataReceiveBuf.BeginInvoke(this, e, null, null);
+                    //複数の登録があると BeginInvoke できないので、１つずつ非同期で呼び出す
+                    foreach (DataReceiveHandler Handler in HeaderDataReceiveBuf.GetInvocationList()) Handler.BeginInvoke(this, e, null, null);
                 } else {
                     HeaderDataReceiveBuf(this, e);
                 }
@@ -60,7 +61,7 @@ namespace DRADETEC.Net {
         protected virtual void OnBodyDataReceive(DataReceiveArgs e) {
             if (BodyDataReceiveBuf != null) {
                 if (EventFire) {
-                    BodyDataReceiveBuf.BeginInvoke(this, e, null, null);
+                    foreach (DataReceiveHandler Handler in BodyDataReceiveBuf.GetInvocationList()) Handler.BeginInvoke(this, e, null, null);
                 } else {
                     BodyDataReceiveBuf(this, e);
                 }
@@ -82,7 +83,7 @@ namespace DRADETEC.Net {
         /// <param name="e">イベントデータを格納している<see cref="DataLoadedArgs"/>オブジェクト</param>
         protected virtual void OnHeaderLoaded(DataLoadedArgs e) {
             if (HeaderLoadedBuf != null) {
-                HeaderLoadedBuf.BeginInvoke(this, e, null, null);
+                foreach (EventHandler Handler in HeaderLoadedBuf.GetInvocationList()) Handler.BeginInvoke(this, e, null, null);
             }
         }
         public event EventHandler BodyLoaded {
@@ -101,7 +102,7 @@ namespace DRADETEC.Net {
         /// <param name="e">イベントデータを格納しているオブジェクト</param>
         protected virtual void OnBodyLoaded(EventArgs e) {
             if (BodyLoadedBuf != null) {
-                BodyLoadedBuf.BeginInvoke(this, e, null, null);
+                foreach (EventHandler Handler in BodyLoadedBuf.GetInvocationList()) Handler.BeginInvoke(this, e, null, null);
             }
         }
         /// <summary>メールデータに割り振られている識別できなId値を取得する</summary>

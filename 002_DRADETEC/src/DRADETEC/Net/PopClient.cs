@@ -223,6 +223,7 @@ namespace DRADETEC.Net
 				this._Session.SendMessage(TestStls);
 				if(TestStls.IsSuccessful)
 				{
+					this.Close();
 					return false;
 				}
 
@@ -234,6 +235,7 @@ namespace DRADETEC.Net
 				}
 				catch(System.Security.Authentication.AuthenticationException)
 				{
+					this.Close();
 					return false;
 				}
 			}
@@ -269,7 +271,7 @@ namespace DRADETEC.Net
 					this._Session.SendMessage( Cmd );
 					if(Cmd.IsSuccessful)
 					{
-						this._Connected = false;
+						this.Close();	//接続を閉じて、次の Connect で接続し直せるようにする
 						return false;
 					}
 				}
@@ -281,7 +283,7 @@ namespace DRADETEC.Net
 					this._Session.SendMessage( Uidl );
 					if(Uidl.IsSuccessful)
 					{
-						this._Connected = false;
+						this.Close();
 						return false;
 					}
 					

@@ -248,7 +248,7 @@ namespace DRADETEC.Pop
 		/// </summary>
 		public void Close()
 		{
-			if(this._NetworkStream != null && this._NetworkStream.Connected)
+			if(this._NetworkStream != null)
 			{
 				this._NetworkStream.Close();
 				this._NetworkStream = null;
@@ -307,12 +307,14 @@ namespace DRADETEC.Pop
 				//送信キューが次のデータを要求するのを待つ
 				lock(this._QueueSendLock)
 				{
-					while(this._SendQueue.Count == 0)
+					while(this._SendQueue.Count == 0 && this._NetworkStream != null)
 					{
 						if(Monitor.Wait( this._QueueSendLock, new TimeSpan( 0, 0, 0, this._KeepAlive )) == false )
 							this.OnMessageNewEvent( EventArgs.Empty );
 					}
 				}
+				if(this._SendQueue.Count == 0)
+					break;
 
 				//送信キューからデータを取り出して送信する
 				PopCommand RequetData = this._SendQueue.Dequeue();

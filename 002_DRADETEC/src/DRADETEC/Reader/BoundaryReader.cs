@@ -79,6 +79,8 @@ namespace DRADETEC.Reader
 
 				while((peek = source.ReadByte()) != -1)
 				{
+					if (d == buffer.Length)
+						System.Array.Resize(ref buffer, d * 2);
 					buffer[d] = (byte)peek;
 					d ++;
 					b ++;

@@ -137,10 +137,15 @@ namespace DRADETEC.Reader
 
 				header_only = NoBodyRead;
 
-				LoadHeader(str);
-				LoadParts(str);
-
-				str.Close();
+				try
+				{
+					LoadHeader(str);
+					LoadParts(str);
+				}
+				finally
+				{
+					str.Close();
+				}
 			}
 			else
 			{

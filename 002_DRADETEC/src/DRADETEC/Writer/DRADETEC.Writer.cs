@@ -73,8 +73,8 @@ namespace DRADETEC.Writer {
         /// <summary>パートとパートを区切る境界文字列生成する</summary>
         /// <returns>多分ユニークな文字列</returns>
         private string GetBoundary() {
-            //乱数を初期化
-            Random num = new Random();
+            //乱数を初期化（続けて作っても同じ値にならないように、毎回ちがう種を使う）
+            Random num = new Random(Guid.NewGuid().GetHashCode());
             byte[] Code = new byte[10];
             //配列にランダム値を格納
             num.NextBytes(Code);

@@ -104,7 +104,7 @@ namespace Mail.Smtp
 
 		public void Disconnect()
 		{
-			if ((tcp_client != null) && (tcp_client.Connected))
+			if (tcp_client != null)
 			{
 				tcp_client.Close();
 				tcp_client = null;

@@ -60,7 +60,7 @@ namespace Mail.Transfer
 			{
 				if( data[i] ==  cntchr)
 				{
-					if( data.Length <= (i+1) || ( data[i+1] == 13 && data[i+2] == 10 ) )
+					if( data.Length <= (i+2) || ( data[i+1] == 13 && data[i+2] == 10 ) )
 					{
 						counter--;
 					}

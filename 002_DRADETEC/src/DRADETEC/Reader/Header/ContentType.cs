@@ -22,7 +22,7 @@ namespace DRADETEC.Reader.Header
 		}
 
 		const string REGEX_HEADER_CONTENT = "(?<Type>[^/]+)/(?<SubType>[^;]+)(;(?<Data>.*))?";
-		const string REGEX_HEADER_DISPOSITION = " *(?<ATTACHMENT>[^;]*) *; *(?<PRAMETER>.*) *";
+		const string REGEX_HEADER_DISPOSITION = " *(?<ATTACHMENT>[^;]*) *(; *(?<PRAMETER>.*) *)?";
 		const string REGEX_ELEMENTPARSE = " *(?<Name>[^*=]+)(\\*(?<NUMBER>[\\d]+))?(?<LUNG>\\*)?=(((?<SubData>[^\";]*))|(\"(?<SubData>([^\"]|([^\\\\](\\\\\\\\)*\\\\\"))*)\"));";
 
 		static Regex HEADER_TYPER = new Regex(REGEX_HEADER_CONTENT, RegexOptions.Compiled);

@@ -54,7 +54,7 @@ namespace DRADETEC.Reader.Header
 			//不要なコメントの削除
 			source = source.Replace("(JST)", "");
 			source = source.Replace("JST", "");
-			source = source.Replace("EDT", ""); //アメリカ夏時間
+			source = source.Replace("EDT", "-0400"); //アメリカ夏時間
 
 			//二重スペースの削除
 			for (; source.IndexOf("  ") != -1; source = source.Replace("  ", " ")) ;
@@ -72,8 +72,8 @@ namespace DRADETEC.Reader.Header
 					"ddd, d MMM yyyy HH':'mm':'ss",		// Mon, 17 Dec 2007 14:13:31
 					"d MMM yyyy HH':'mm':'ss zzz",		// 17 Dec 2007 14:13:31 +0900
 					"ddd MMM d HH':'mm':'ss yyyy",		// Mon Dec 17 14:13:31 2007
-					"yyyy'/'MM'/'dd HH':'mm",			// 2008/2/13 10:20
-					"yyyy'/'MM'/'dd H':'mm",			// 2008/2/13 7:20
+					"yyyy'/'M'/'d HH':'mm",			// 2008/2/13 10:20
+					"yyyy'/'M'/'d H':'mm",			// 2008/2/13 7:20
 					"r"
 						};
 

@@ -55,7 +55,7 @@ namespace DRADETEC.Writer.Header {
             //非０の文字数の場合
             if (0 < Text.Length) {
                 //BASE64符号化して=?で挟んだ文字列
-                return "=?" + MailDefaults.JisEncodingName + "?B?" + base64Encoder.ByteString2CTE(enc.GetBytes(Text)) + "?=";
+                return "=?" + (enc == MailDefaults.JisEncoding ? MailDefaults.JisEncodingName : enc.WebName) + "?B?" + base64Encoder.ByteString2CTE(enc.GetBytes(Text)) + "?=";
             } else {
                 return string.Empty;
             }

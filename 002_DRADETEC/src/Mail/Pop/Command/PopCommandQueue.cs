@@ -51,14 +51,14 @@ namespace Mail.Pop.Command
 		}
 
 		/// <summary>
-		/// コマンドをキューに追加します。
+		/// コマンドをキューに追加します。優先コマンドは優先でないコマンドより前に入ります。
 		/// </summary>
 		/// <param name="command">追加するコマンド</param>
 		public void Enqueue( PopCommand command )
 		{
 			lock( this.mCommands )
 			{
-				if( command.IsPriority )
+				if( !command.IsPriority )
 				{
 					this.mCommands.Add( command );
 					return;
@@ -66,7 +66,7 @@ namespace Mail.Pop.Command
 
 				for( int i=0; i<this.mCommands.Count; i++ )
 				{
-					if( ((PopCommand)this.mCommands[i]).IsPriority )
+					if( !((PopCommand)this.mCommands[i]).IsPriority )
 					{
 						this.mCommands.Insert( i, command );
 						return;

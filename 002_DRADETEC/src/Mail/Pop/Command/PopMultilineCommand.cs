@@ -92,6 +92,11 @@ namespace Mail.Pop.Command
 				{
 					return false;
 				}
+				if( readLength == 0 )
+				{
+					// サーバーが切断した
+					return false;
+				}
 
 				for( int i=0; i<readLength; i++ )
 				{
@@ -163,7 +168,8 @@ namespace Mail.Pop.Command
 					break;
 				}
 
-				if( this.mLength == 3 )
+				// 本文が空（"." だけの行）
+				if( this.mLength == 3 && body[0] == 46 && body[1] == 13 && body[2] == 10 )
 				{
 					this.mLength = 0;
 					break;
@@ -178,6 +184,11 @@ namespace Mail.Pop.Command
 				}
 				catch
 				{
+					return false;
+				}
+				if( readLength == 0 )
+				{
+					// サーバーが切断した
 					return false;
 				}
 
