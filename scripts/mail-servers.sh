@@ -11,6 +11,7 @@
 # POP3 (dovecot): 2110 plain + STLS, 2995 POP3S; USER/PASS and APOP; UIDL = Maildir file name.
 # Users: alice/alicepass (alice@localhost), bob/bobpass (bob@localhost).
 # State in $MAILTEST_ROOT (default /tmp/mailtest): cert.pem/key.pem (self-signed, CN localhost, kept),
+#   trust/<subject hash>.0 (cert.pem as a Mono trust store file, for .mono/new-certs/Trust),
 #   maildir/<user>/{new,cur,tmp} (owned by user mail), smtpd.log, dovecot.log, passwd, dovecot.conf.
 # Needs: python3-aiosmtpd (for /usr/bin/python3), dovecot-pop3d, openssl.
 set -u
@@ -52,6 +53,7 @@ start() {
 	chmod 755 "$ROOT"
 	[ -f "$ROOT/cert.pem" ] || openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj /CN=localhost \
 		-addext "subjectAltName=DNS:localhost,IP:127.0.0.1" -keyout "$ROOT/key.pem" -out "$ROOT/cert.pem" 2>/dev/null
+	mkdir -p "$ROOT/trust" && cp "$ROOT/cert.pem" "$ROOT/trust/$(openssl x509 -in "$ROOT/cert.pem" -noout -subject_hash).0"
 	for u in $USERS; do echo "${u%%:*}:{PLAIN}${u#*:}::::::"; done >"$ROOT/passwd"
 	clean
 	cat >"$ROOT/dovecot.conf" <<-EOF

@@ -47,8 +47,11 @@ Partial Public Class MainForm
 
     Private Sub LoadSettings()
         Try
-            'アップデートする
-            My.Settings.Upgrade()
+            'バージョンが上がって最初の起動の時だけ、前のバージョンの設定を引き継ぐ
+            If My.Settings.UpgradeRequired Then
+                My.Settings.Upgrade()
+                My.Settings.UpgradeRequired = False
+            End If
 
             'フォームの位置とサイズを復元する
             Me.Width = My.Settings.MainForm_Width
@@ -77,11 +80,13 @@ Partial Public Class MainForm
 
     Private Sub MainForm_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Try
-            'フォームの位置、サイズを保存する
-            My.Settings.MainForm_Width = Me.Width
-            My.Settings.MainForm_Height = Me.Height
-            My.Settings.MainForm_Location_X = Me.Location.X
-            My.Settings.MainForm_Location_Y = Me.Location.Y
+            'フォームの位置、サイズを保存する（最小化・最大化している時は通常の時の値を残す）
+            If Me.WindowState = FormWindowState.Normal Then
+                My.Settings.MainForm_Width = Me.Width
+                My.Settings.MainForm_Height = Me.Height
+                My.Settings.MainForm_Location_X = Me.Location.X
+                My.Settings.MainForm_Location_Y = Me.Location.Y
+            End If
             My.Settings.MainForm_WindowState = Me.WindowState
 
             '設定を保存 (Mono saves a never-edited default as an empty string unless it is set once)
@@ -184,8 +189,8 @@ Partial Public Class MainForm
             AddHandler smtp.CertificateValidation, AddressOf smtp_CertificateValidation
 
             Me.AppendLog(Me.txtSmtpServer.Text & "に接続を開始します・・・", Nothing)
-            ' If the connection fails, the batch ends here without closing smtp and without
-            ' offering the export.
+            ' If the connection fails (Connect closes its own connection), the batch ends here
+            ' without offering the export.
             If smtp.Connect() = False Then
                 Me.AppendLog(Me.txtSmtpServer.Text & "への接続に失敗しました。", Nothing)
                 Exit Sub

@@ -329,7 +329,7 @@ Partial Public Class MainForm
         'MimeTypeの検索
         For Each ici In ImageCodecInfo.GetImageDecoders
             For Each format In ici.FilenameExtension.Split(CChar(";"))
-                If format.ToLower.EndsWith(ext) Then
+                If ext <> "" AndAlso format.ToLower.EndsWith(ext) Then
                     Return ici.MimeType
                 End If
             Next
@@ -416,8 +416,8 @@ Partial Public Class MainForm
     '機能：SSLを使用している場合、検証を行うことができる
     '      Cancel = Trueとした場合、SSL通信は強制的に終了される
     Private Sub smtp_CertificateValidation(ByVal sender As Object, ByVal e As DRADETEC.Net.CertificateValidationArgs)
-        '全てのエラーを無視する
-        e.Cancel = False
+        'エラーのある証明書は受け入れない
+        e.Cancel = True
     End Sub
 
     Private Sub AppendLog(ByVal msg As String, Optional ByRef dr As MyDBDataSet.SendListRow = Nothing)
@@ -457,8 +457,10 @@ Partial Public Class MainForm
                     file0str = My.Computer.FileSystem.ReadAllText(file0filepath, System.Text.Encoding.GetEncoding("Shift_JIS"))
                     '@件名部に@file0の１行目を貼り付ける@
                     If chkFile0InSubject.Checked Then
-                        defsubjectlocal = file0str.Substring(0, CInt(file0str.IndexOf(vbCrLf)))
-                        defbodylocal = file0str.Substring(CInt(file0str.IndexOf(vbCrLf) + 2))
+                        '１行だけのファイルやLFだけの改行でも、最初の行とその後ろに分ける
+                        Dim file0reader As New IO.StringReader(file0str)
+                        defsubjectlocal = file0reader.ReadLine()
+                        defbodylocal = file0reader.ReadToEnd()
                     Else
                         defbodylocal = file0str
                     End If
@@ -467,8 +469,9 @@ Partial Public Class MainForm
                         file0bodystr = My.Computer.FileSystem.ReadAllText(txtFile0.Text, System.Text.Encoding.GetEncoding("Shift_JIS"))
                         '@件名部に@file0の１行目を貼り付ける@
                         If chkFile0InSubject.Checked Then
-                            defsubject = file0bodystr.Substring(0, CInt(file0bodystr.IndexOf(vbCrLf)))
-                            defmubody = file0bodystr.Substring(CInt(file0bodystr.IndexOf(vbCrLf) + 2))
+                            Dim file0reader As New IO.StringReader(file0bodystr)
+                            defsubject = file0reader.ReadLine()
+                            defmubody = file0reader.ReadToEnd()
                         Else
                             defmubody = file0bodystr
                         End If

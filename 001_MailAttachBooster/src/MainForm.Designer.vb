@@ -950,7 +950,7 @@ Partial Class MainForm
         Me.txtLog.Multiline = True
         Me.txtLog.Name = "txtLog"
         Me.txtLog.ReadOnly = True
-        Me.txtLog.ScrollBars = System.Windows.Forms.ScrollBars.Horizontal
+        Me.txtLog.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtLog.Size = New System.Drawing.Size(255, 79)
         Me.txtLog.TabIndex = 4
         Me.txtLog.TabStop = False

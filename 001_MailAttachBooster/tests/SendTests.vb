@@ -143,16 +143,17 @@ Public Class SendTests
     End Sub
 
     ''' <summary>
-    ''' File0 (row path, else the common one) as the body, with and without its first line as the
-    ''' subject; slot 0 is then not attached.
+    ''' File0 (row path, else the common one; CRLF or LF line ends) as the body, with and without its
+    ''' first line as the subject; slot 0 is then not attached.
     ''' </summary>
     <Theory>
-    <InlineData(False)>
-    <InlineData(True)>
-    Public Sub File0AsBody(inSubject As Boolean)
+    <InlineData(False, vbCrLf)>
+    <InlineData(True, vbCrLf)>
+    <InlineData(True, vbLf)>
+    Public Sub File0AsBody(inSubject As Boolean, newLine As String)
         Form.txtSubject.Text = "共通件名" : Form.chkFile0InBody.Checked = True : Form.chkFile0InSubject.Checked = inSubject
-        Form.txtFile0.Text = NewFile("common0.txt", "共通一行目" & vbCrLf & "共通二行目")
-        Import("To|File0|File1", "bob@example.test|" & NewFile("row0.txt", "一行目" & vbCrLf & "二行目") & "|" & NewFile("a.txt", "A"), "bob@example.test||")
+        Form.txtFile0.Text = NewFile("common0.txt", "共通一行目" & newLine & "共通二行目")
+        Import("To|File0|File1", "bob@example.test|" & NewFile("row0.txt", "一行目" & newLine & "二行目") & "|" & NewFile("a.txt", "A"), "bob@example.test||")
         Send(DialogResult.No)
 
         Dim rowMail As MailReader = FormDriver.Mails("bob", Row(0).MessageID).Single()
@@ -203,21 +204,25 @@ Public Class SendTests
 
     ''' <summary>
     ''' Each logon of cboSmtpAuth (its AUTH command in the log box; POP before SMTP logs on to the POP
-    ''' server first), SSL on the SMTPS port, and a wrong password (no connection, nothing sent).
+    ''' server first), SSL on the SMTPS port (to "localhost", which the trusted certificate names; to
+    ''' 127.0.0.1 the certificate's name is wrong and it is refused), and a wrong password (no
+    ''' connection, nothing sent).
     ''' </summary>
     <Theory>
-    <InlineData("なし", "2525", False, "", "", True)>
-    <InlineData("Auto(CRAM-MD5/PLAIN/LOGIN)", "2525", False, "alicepass", "AUTH CRAM-MD5", True)>
-    <InlineData("CRAM-MD5", "2525", False, "alicepass", "AUTH CRAM-MD5", True)>
-    <InlineData("PLAIN", "2525", False, "alicepass", "AUTH PLAIN", True)>
-    <InlineData("LOGIN", "2525", False, "alicepass", "AUTH LOGIN", True)>
-    <InlineData("POP before SMTP", "2525", False, "alicepass", "", True)>
-    <InlineData("PLAIN", "2465", True, "alicepass", "AUTH PLAIN", True)>
-    <InlineData("LOGIN", "2525", False, "wrong", "AUTH LOGIN", False)>
-    Public Sub Logons(auth As String, port As String, ssl As Boolean, password As String, command As String, sent As Boolean)
+    <InlineData("なし", "127.0.0.1", "2525", False, "", "", True)>
+    <InlineData("Auto(CRAM-MD5/PLAIN/LOGIN)", "127.0.0.1", "2525", False, "alicepass", "AUTH CRAM-MD5", True)>
+    <InlineData("CRAM-MD5", "127.0.0.1", "2525", False, "alicepass", "AUTH CRAM-MD5", True)>
+    <InlineData("PLAIN", "127.0.0.1", "2525", False, "alicepass", "AUTH PLAIN", True)>
+    <InlineData("LOGIN", "127.0.0.1", "2525", False, "alicepass", "AUTH LOGIN", True)>
+    <InlineData("POP before SMTP", "127.0.0.1", "2525", False, "alicepass", "", True)>
+    <InlineData("PLAIN", "localhost", "2465", True, "alicepass", "AUTH PLAIN", True)>
+    <InlineData("PLAIN", "127.0.0.1", "2465", True, "alicepass", "", False)>
+    <InlineData("LOGIN", "127.0.0.1", "2525", False, "wrong", "AUTH LOGIN", False)>
+    Public Sub Logons(auth As String, server As String, port As String, ssl As Boolean, password As String, command As String, sent As Boolean)
         Dim popLogins As Func(Of Integer) = Function() IO.File.ReadAllLines(IO.Path.Combine(FormDriver.MailRoot, "..", "dovecot.log")).Count(Function(l) l.Contains("Login: user=<alice>"))
         Dim popBefore As Integer = popLogins()
-        Form.cboSmtpAuth.Text = auth : Form.txtSmtpPort.Text = port : Form.chkSmtpSSL.Checked = ssl
+        TestHome.TrustMailServers()
+        Form.cboSmtpAuth.Text = auth : Form.txtSmtpServer.Text = server : Form.txtSmtpPort.Text = port : Form.chkSmtpSSL.Checked = ssl
         Form.txtSmtpAccount.Text = "alice" : Form.txtSmtpPassword.Text = password
         Form.txtPopServer.Text = "127.0.0.1" : Form.txtPopPort.Text = "2110"
         Import("To", "alice@example.test")

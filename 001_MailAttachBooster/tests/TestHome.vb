@@ -18,4 +18,12 @@ Friend Module TestHome
     Friend Function Use() As String
         Return Folder
     End Function
+
+    ''' <summary>Puts the mail servers' certificate in Mono's trust store here, so SSL to "localhost" validates.</summary>
+    Friend Sub TrustMailServers()
+        Dim trust As String = IO.Directory.CreateDirectory(IO.Path.Combine(Folder, "config", ".mono", "new-certs", "Trust")).FullName
+        For Each file As String In IO.Directory.GetFiles(IO.Path.Combine(FormDriver.MailRoot, "..", "trust"))
+            IO.File.Copy(file, IO.Path.Combine(trust, IO.Path.GetFileName(file)), True)
+        Next
+    End Sub
 End Module
