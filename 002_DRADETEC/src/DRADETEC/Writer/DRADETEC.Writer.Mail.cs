@@ -108,8 +108,8 @@ namespace DRADETEC.Writer {
         /// <summary>メール本文内のMessage-IDを生成して、返す</summary>
         /// <returns>生成したID</returns>
         private string MessageIdCreate() {
-            //ランダムバイト値で簡易IDを生成
-            Random num = new Random();
+            //ランダムバイト値で簡易IDを生成（続けて作っても同じ値にならないように、毎回ちがう種を使う）
+            Random num = new Random(Guid.NewGuid().GetHashCode());
             byte[] Code = new byte[10];
             num.NextBytes(Code);
             //年月日時分秒＋ランダムID＋＠＋コンピュータ名で一意性を確保する
