@@ -30,40 +30,40 @@ namespace DRADETEC.Net
 			this._LogonEnable = false;
 		}
 
-		bool IPopLogon.Connection(string s_,out string s)
+		bool IPopLogon.Connection(string ReceiveData,out string SendData)
 		{
-			if(s_.ToUpper().StartsWith("+OK") == false)
+			if(ReceiveData.ToUpper().StartsWith("+OK") == false)
 			{
-				s = null;
+				SendData = null;
 				return false;
 			}
 			switch(this._Step)
 			{
 				case 0:
-					s = "USER " + this._UserID;
+					SendData = "USER " + this._UserID;
 					this._Step = 1;
 					return true;
 
 				case 1:
-					s = "PASS " + this._Password;
+					SendData = "PASS " + this._Password;
 					this._Step = 2;
 					return true;
 
 				case 2:
-					s = null;
+					SendData = null;
 					this._Step = 3;
 					this._LogonEnable = true;
 					return false;
 
 				default:
-					s = null;
+					SendData = null;
 					return false;
 			}
 		}
 
-		bool IPopLogon.Exit(string s_,out string s)
+		bool IPopLogon.Exit(string ReceiveData,out string SendData)
 		{
-			s = "QUIT";
+			SendData = "QUIT";
 			return false;
 		}
 

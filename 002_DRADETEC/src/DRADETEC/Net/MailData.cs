@@ -11,7 +11,7 @@ namespace DRADETEC.Net {
         private EventHandler HeaderLoadedBuf;  
         private EventHandler BodyLoadedBuf;  
         private int Num;  
-        private string Guid;  
+        private string UniqueId;  
         private int Size;  
         private int HLoadedSize;  
         private int BLoadedSize;  
@@ -107,7 +107,7 @@ namespace DRADETEC.Net {
         }
         /// <summary>メールデータに割り振られている識別できなId値を取得する</summary>
         public string UID { get {
-            return Guid;
+            return UniqueId;
         } }
         /// <summary>メールデータ全体のサイズをByte値で取得する</summary>
         public int Length { get {
@@ -131,7 +131,7 @@ namespace DRADETEC.Net {
         } }
         internal MailData(int Num, string UID, int Length, PopClient Pop) {
             this.Num = Num;
-            this.Guid = UID;
+            this.UniqueId = UID;
             Size = Length;
             HLoadedSize = 0;
             BLoadedSize = 0;

@@ -208,20 +208,20 @@ namespace DRADETEC.Net
 				throw Ex;
 			}
 			
-			CapabilityCommand Test = new CapabilityCommand();
-			this._Session.SendMessage(Test);	//利用可能コマンドの問い合わせ
+			CapabilityCommand Capability = new CapabilityCommand();
+			this._Session.SendMessage(Capability);	//利用可能コマンドの問い合わせ
 
-			StlsCommand TestStls = new StlsCommand();
+			StlsCommand Stls = new StlsCommand();
 			//サーバに送信
 			if( 
 				this._UseEncrypted == AuthenticationProtocols.TLS || 
 				( this._UseEncrypted == AuthenticationProtocols.TryTLS && 
-				Test.IsCommandSupported(TestStls) == CapabilityCommand.CapabilitySupport.Support
+				Capability.IsCommandSupported(Stls) == CapabilityCommand.CapabilitySupport.Support
 				)
 			)
 			{
-				this._Session.SendMessage(TestStls);
-				if(TestStls.IsSuccessful)
+				this._Session.SendMessage(Stls);
+				if(Stls.IsSuccessful)
 				{
 					this.Close();
 					return false;
@@ -321,7 +321,7 @@ namespace DRADETEC.Net
 				if(this._Session != null)
 				{
 					PopQuitCommand Quit = new PopQuitCommand( this._LogonHandler, false );
-					Quit.Dispose += new EventHandler( this.Document_OnDispose );
+					Quit.Dispose += new EventHandler( this.Command_OnDispose );
 					this._Session.SendMessage( Quit );
 				}
 				this._Connected = false;
@@ -341,19 +341,19 @@ namespace DRADETEC.Net
 			const int Element = 1;
 			const int ListMessageSize = 1;
 
-			string[] LeftProperty = Uidl.Split(new char[]{'\r'});
-			string[] RightProperty = List.Split(new char[]{'\r'});
+			string[] UidlLines = Uidl.Split(new char[]{'\r'});
+			string[] ListLines = List.Split(new char[]{'\r'});
 			for(	int RowIndex = Element;
-				RowIndex < LeftProperty.Length-2 && 
-				RowIndex < RightProperty.Length-2; 
+				RowIndex < UidlLines.Length-2 && 
+				RowIndex < ListLines.Length-2; 
 				RowIndex ++ )
 			{
 				//Uidl
-				string[] UidlSource = LeftProperty[RowIndex].Substring(1).Split(new char[]{' '});
+				string[] UidlSource = UidlLines[RowIndex].Substring(1).Split(new char[]{' '});
 				int MailNumber = int.Parse( UidlSource[0] );
 				string MessageKey = UidlSource[1];
 				//List
-				string[] ListSource = RightProperty[RowIndex].Substring(1).Split(new char[]{' '});
+				string[] ListSource = ListLines[RowIndex].Substring(1).Split(new char[]{' '});
 				int MessageSize = int.Parse(ListSource[ListMessageSize]);
 				this._MailList.Add(new MailData(MailNumber, MessageKey, MessageSize, this));
 			}
@@ -368,9 +368,9 @@ namespace DRADETEC.Net
 			if(this._Session == null)
 				return false;
 
-			PopResetCommand Temp= new PopResetCommand();
-			this._Session.SendMessage(Temp);
-			return (Temp.IsSuccessful==false);
+			PopResetCommand Reset= new PopResetCommand();
+			this._Session.SendMessage(Reset);
+			return (Reset.IsSuccessful==false);
 		}
 
 		/// <summary>
@@ -397,8 +397,8 @@ namespace DRADETEC.Net
 		{
 			if(this._UseKeepAlive)
 			{
-				PopNoopCommand Temp = new PopNoopCommand();
-				this._Session.SendMessage( Temp );
+				PopNoopCommand Noop = new PopNoopCommand();
+				this._Session.SendMessage( Noop );
 			}
 		}
 
@@ -407,10 +407,10 @@ namespace DRADETEC.Net
 		/// </summary>
 		/// <param name="sender"></param>
 		/// <param name="e"></param>
-		private void Document_OnDispose( object sender, EventArgs e )
+		private void Command_OnDispose( object sender, EventArgs e )
 		{
-			PopCommand c = (PopCommand)sender;
-			c.Dispose -= new EventHandler( this.Document_OnDispose );
+			PopCommand Command = (PopCommand)sender;
+			Command.Dispose -= new EventHandler( this.Command_OnDispose );
 			this._Session.Close();
 			this._Session.MessageNewEvent -= new EventHandler( this._Session_MessageNewEvent );
 			this._Session = null;
