@@ -10,25 +10,25 @@ namespace Mail.Smtp
 		public readonly string ServerMessage;
 		public readonly string ReplyText;
 
-		internal SmtpException2( SmtpSession e, string CommandString ):base( "予期せぬエラーが発生しました(code = " + e.LastReplyCode + ")\r\n" + CommandString + "\r\n" + e.GetReplyText( (int)e.LastReplyCode ) )
+		internal SmtpException2( SmtpSession Session, string CommandString ):base( "予期せぬエラーが発生しました(code = " + Session.LastReplyCode + ")\r\n" + CommandString + "\r\n" + Session.GetReplyText( (int)Session.LastReplyCode ) )
 		{
-			this.ReplyCode	= e.LastReplyCode;
+			this.ReplyCode	= Session.LastReplyCode;
 			this.ServerMessage	= CommandString;
-			this.ReplyText= e.GetReplyText( (int)this.ReplyCode );
+			this.ReplyText= Session.GetReplyText( (int)this.ReplyCode );
 			this.ReplyNumber = (int)this.ReplyCode;
 		}
 
-		internal SmtpException2( SmtpSession e, string CommandString, string ExceptionMessage ):base( ExceptionMessage )
+		internal SmtpException2( SmtpSession Session, string CommandString, string ExceptionMessage ):base( ExceptionMessage )
 		{
-			this.ReplyCode	= e.LastReplyCode;
+			this.ReplyCode	= Session.LastReplyCode;
 			this.ServerMessage	= CommandString;
-			this.ReplyText= e.GetReplyText( (int)this.ReplyCode );
+			this.ReplyText= Session.GetReplyText( (int)this.ReplyCode );
 			this.ReplyNumber = (int)this.ReplyCode;
 		}
 
-		internal SmtpException2( ReplyCode e, string CommandString ):base( CommandString )
+		internal SmtpException2( ReplyCode Code, string CommandString ):base( CommandString )
 		{
-			this.ReplyCode	= e;
+			this.ReplyCode	= Code;
 			this.ServerMessage	= string.Empty;
 			this.ReplyText= string.Empty;
 			this.ReplyNumber = (int)this.ReplyCode;

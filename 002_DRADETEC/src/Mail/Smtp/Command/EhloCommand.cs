@@ -33,10 +33,10 @@ namespace Mail.Smtp.Command
 			}
 		}
 
-		public EhloCommand(ISmtpLogon l , string g)
+		public EhloCommand(ISmtpLogon Logon , string Greeting)
 		{
-			logon = l;
-			greeting = g;
+			logon = Logon;
+			greeting = Greeting;
 		}
 
 		protected override bool Execute()

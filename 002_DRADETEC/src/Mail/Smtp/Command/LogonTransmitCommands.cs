@@ -37,24 +37,24 @@ namespace Mail.Smtp.Command
 		}
 	}
 
-	class EhloCommand2 : SmtpCommand
+	class LogonCommand : SmtpCommand
 	{
 		const string COMMAND_SEARCH_PATTERN = "250( |\\-)SIZE *(?<SIZE>[\\d]+)";
 		const string STARTTLS_SEARCH_PATTERN = "250( |\\-)STARTTLS";
 		static Regex CommandsPattern = new Regex(COMMAND_SEARCH_PATTERN, RegexOptions.Compiled);
 		static Regex STARTTLSPattern = new Regex(STARTTLS_SEARCH_PATTERN, RegexOptions.Compiled);
 		readonly ISmtpLogon Logon;
-		readonly EhloCommand Commands;
-		public EhloCommand2(ISmtpLogon Logon, EhloCommand Commands)
+		readonly EhloCommand Ehlo;
+		public LogonCommand(ISmtpLogon Logon, EhloCommand Ehlo)
 		{
 			this.Logon = Logon;
-			this.Commands = Commands;
+			this.Ehlo = Ehlo;
 		}
 
 		protected override bool Execute()
 		{
 			// EHLOの応答から始め、ログオン方式が求める限り送受信する
-			string response = Commands.Response;
+			string response = Ehlo.Response;
 			string send, log;
 			while (Logon.Connection(response, out send, out log))
 			{

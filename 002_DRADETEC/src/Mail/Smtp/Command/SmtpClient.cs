@@ -88,7 +88,7 @@ namespace DRADETEC.Net {
         private MessageReceiveHandler MessageReceiveBuf;  
         private MessageSendHandler MessageSendBuf;  
         private CertificateValidationHandler CertificateValidationBuf;  
-        private ISmtpLogon SmtpBodyBuf;  
+        private ISmtpLogon SmtpLogonBuf;  
         private string HostNameBuf;  
         private int PortBuf;  
         private int TimeOutIntervalBuf;  
@@ -186,17 +186,17 @@ namespace DRADETEC.Net {
             }
             return false;
         } }
-        public SmtpClient(System.Net.IPAddress Address, int Port) : this(Address, Port, (ISmtpLogon)null) {
+        public SmtpClient(System.Net.IPAddress Address, int Port) : this(Address, Port, null) {
         }
-        public SmtpClient(string HostName, int Port) : this(HostName, Port, (ISmtpLogon)null) {
+        public SmtpClient(string HostName, int Port) : this(HostName, Port, null) {
         }
         public SmtpClient(System.Net.IPAddress Address, int Port, ISmtpLogon SmtpLogon) : this(Address.ToString(), Port, SmtpLogon) {
         }
         public SmtpClient(string HostName, int Port, ISmtpLogon SmtpLogon) {
             if (SmtpLogon != null) {
-                SmtpBodyBuf = SmtpLogon;
+                SmtpLogonBuf = SmtpLogon;
             } else {
-                SmtpBodyBuf = new NullLogon();
+                SmtpLogonBuf = new NullLogon();
             }
             HostNameBuf = HostName;
             PortBuf = Port;
@@ -216,18 +216,18 @@ namespace DRADETEC.Net {
             try {
                 System.Net.Security.RemoteCertificateValidationCallback Trust = new System.Net.Security.RemoteCertificateValidationCallback(TrustReceive);
                 string Greeting = AuthenticationProtocolBuf == AuthenticationProtocols.SSL ? SmtpBase.ConnectSecure(Trust) : SmtpBase.Connect();
-                SmtpBodyBuf.Initialize();
-                EhloCommand Ehlo = new EhloCommand(SmtpBodyBuf, Greeting);
+                SmtpLogonBuf.Initialize();
+                EhloCommand Ehlo = new EhloCommand(SmtpLogonBuf, Greeting);
                 SmtpBase.ExecuteCommand(Ehlo);
                 //TLSはSTARTTLS必須、TryTLSはサーバーが対応している時のみSTARTTLSを行い、EHLOからやり直す
                 RequireSTARTTLSBuf = AuthenticationProtocolBuf == AuthenticationProtocols.TLS || (AuthenticationProtocolBuf == AuthenticationProtocols.TryTLS && Ehlo.SupportsStartTls);
                 if (RequireSTARTTLSBuf) {
                     SmtpBase.ExecuteCommand(new StartTlsCommand());
                     SmtpBase.UpgradeToSsl(Trust);
-                    Ehlo = new EhloCommand(SmtpBodyBuf, Greeting);
+                    Ehlo = new EhloCommand(SmtpLogonBuf, Greeting);
                     SmtpBase.ExecuteCommand(Ehlo);
                 }
-                SmtpBase.ExecuteCommand(new EhloCommand2(SmtpBodyBuf, Ehlo));
+                SmtpBase.ExecuteCommand(new LogonCommand(SmtpLogonBuf, Ehlo));
                 MaxMailSizeBuf = Ehlo.MaxSize;
                 return true;
             } catch {
@@ -265,7 +265,7 @@ namespace DRADETEC.Net {
             if (SmtpBase != null) {
                 try {
                     QuitCommand Comm = new QuitCommand();
-                    SmtpBase.ExecuteCommand((SmtpCommand)Comm);
+                    SmtpBase.ExecuteCommand(Comm);
                 } finally {
                     SmtpBase.Disconnect();
                     SmtpBase = null;
