@@ -19,9 +19,9 @@ namespace DRADETEC.Pop
 		private const int TransferBufferSize = 1024 * 10;
 
 		/// <summary>メッセージ受信</summary>
-		private EventHandler _MessageReceive;
+		private EventHandler _MessageNewEvent;
 		/// <summary>メッセージ受信</summary>
-		private MessageReceiveHandler _MessageReceive_EX;
+		private MessageReceiveHandler _MessageReceive;
 		/// <summary>メッセージ送信</summary>
 		private MessageSendHandler _MessageSend;
 		/// <summary>アドレス</summary>
@@ -35,7 +35,7 @@ namespace DRADETEC.Pop
 		/// <summary>通信ストリーム</summary>
 		private Stream _Network;
 		/// <summary>TCP接続</summary>
-		private TcpClient _NetworkStream;
+		private TcpClient _TcpClient;
 		/// <summary>送信用キュー</summary>
 		private PopCommandQueue _SendQueue;
 		/// <summary>送信結果を受け取る</summary>
@@ -73,15 +73,15 @@ namespace DRADETEC.Pop
 		/// <summary>メッセージ受信</summary>
 		public event MessageReceiveHandler MessageReceive
 		{
-			add { this._MessageReceive_EX += value; }
-			remove { this._MessageReceive_EX -= value; }
+			add { this._MessageReceive += value; }
+			remove { this._MessageReceive -= value; }
 		}
 
 		/// <summary>送信キューが keepalive 間隔の間空いていた時に発生</summary>
 		public event EventHandler MessageNewEvent
 		{
-			add { this._MessageReceive += value; }
-			remove { this._MessageReceive -= value; }
+			add { this._MessageNewEvent += value; }
+			remove { this._MessageNewEvent -= value; }
 		}
 
 		/// <summary>
@@ -90,8 +90,8 @@ namespace DRADETEC.Pop
 		/// <param name="o"></param>
 		private void OnMessageReceive( MessageArgs o )
 		{
-			if( this._MessageReceive_EX != null )
-				this._MessageReceive_EX( this, o );
+			if( this._MessageReceive != null )
+				this._MessageReceive( this, o );
 		}
 
 		/// <summary>
@@ -100,8 +100,8 @@ namespace DRADETEC.Pop
 		/// <param name="e"></param>
 		private void OnMessageNewEvent( EventArgs e )
 		{
-			if( this._MessageReceive != null )
-				this._MessageReceive( this, e );
+			if( this._MessageNewEvent != null )
+				this._MessageNewEvent( this, e );
 		}
 
 		/// <summary>
@@ -130,10 +130,10 @@ namespace DRADETEC.Pop
 			set
 			{
 				this._TimeOut = value;
-				if( this._NetworkStream != null )
+				if( this._TcpClient != null )
 				{
-					this._NetworkStream.ReceiveTimeout = this._TimeOut * 1000;
-					this._NetworkStream.SendTimeout = this._TimeOut * 1000;
+					this._TcpClient.ReceiveTimeout = this._TimeOut * 1000;
+					this._TcpClient.SendTimeout = this._TimeOut * 1000;
 				}
 			}
 		}
@@ -181,7 +181,7 @@ namespace DRADETEC.Pop
 		/// <param name="Validation">サーバー証明書の検証</param>
 		public void TlsConnect( RemoteCertificateValidationCallback Validation )
 		{
-			SslStream Ssl = new SslStream( this._NetworkStream.GetStream(), false, Validation, null );
+			SslStream Ssl = new SslStream( this._TcpClient.GetStream(), false, Validation, null );
 			Ssl.AuthenticateAsClient( this._HostName );
 			this._Network = Ssl;
 		}
@@ -214,7 +214,7 @@ namespace DRADETEC.Pop
 				Client.Close();
 				throw;
 			}
-			this._NetworkStream = Client;
+			this._TcpClient = Client;
 
 			this._SendThread = new Thread( new ThreadStart( this.SendProcess ) );
 			this._SendThread.IsBackground = true;
@@ -248,10 +248,10 @@ namespace DRADETEC.Pop
 		/// </summary>
 		public void Close()
 		{
-			if(this._NetworkStream != null)
+			if(this._TcpClient != null)
 			{
-				this._NetworkStream.Close();
-				this._NetworkStream = null;
+				this._TcpClient.Close();
+				this._TcpClient = null;
 			}
 		}
 
@@ -274,14 +274,14 @@ namespace DRADETEC.Pop
 				
 				while(Command.EventQueue.Count != 0)
 				{
-					PopEventQueue.PopEvent Temp = Command.EventQueue.Dequeue();
-					switch(Temp.Kind)
+					PopEventQueue.PopEvent Event = Command.EventQueue.Dequeue();
+					switch(Event.Kind)
 					{
 						case PopEventQueue.PopEvent.PopEventKind.Sent:
-							this.OnMessageSend(Temp.Args);
+							this.OnMessageSend(Event.Args);
 							break;
 						case PopEventQueue.PopEvent.PopEventKind.Received:
-							this.OnMessageReceive(Temp.Args);
+							this.OnMessageReceive(Event.Args);
 							break;
 					}
 				}
@@ -302,12 +302,12 @@ namespace DRADETEC.Pop
 		/// </summary>
 		private void SendProcess()
 		{
-			while(this._NetworkStream != null)
+			while(this._TcpClient != null)
 			{
 				//送信キューが次のデータを要求するのを待つ
 				lock(this._QueueSendLock)
 				{
-					while(this._SendQueue.Count == 0 && this._NetworkStream != null)
+					while(this._SendQueue.Count == 0 && this._TcpClient != null)
 					{
 						if(Monitor.Wait( this._QueueSendLock, new TimeSpan( 0, 0, 0, this._KeepAlive )) == false )
 							this.OnMessageNewEvent( EventArgs.Empty );
@@ -341,13 +341,13 @@ namespace DRADETEC.Pop
 		/// </summary>
 		private void ReceiveProcess()
 		{
-			while( this._NetworkStream != null )
+			while( this._TcpClient != null )
 			{
 				lock(this._QueueReceiveLock)
 				{
 					while(this._ReceiveQueue.Count == 0)
 					{
-						if( this._NetworkStream == null )
+						if( this._TcpClient == null )
 							break;
 
 						Monitor.Wait( this._QueueReceiveLock );
@@ -356,14 +356,14 @@ namespace DRADETEC.Pop
 
 				while(this._ReceiveQueue.Count != 0)
 				{
-					PopEventQueue.PopEvent Temp = this._ReceiveQueue.Dequeue();
-					switch(Temp.Kind)
+					PopEventQueue.PopEvent Event = this._ReceiveQueue.Dequeue();
+					switch(Event.Kind)
 					{
 						case PopEventQueue.PopEvent.PopEventKind.Sent:
-							this.OnMessageSend( Temp.Args );
+							this.OnMessageSend( Event.Args );
 							break;
 						case PopEventQueue.PopEvent.PopEventKind.Received:
-							this.OnMessageReceive( Temp.Args );
+							this.OnMessageReceive( Event.Args );
 							break;
 					}
 				}
@@ -381,11 +381,11 @@ namespace DRADETEC.Pop
 		/// <param name="e"></param>
 		private void AddReceiveEvent( object o, MessageArgs e )
 		{
-			PopCommand Temp = (PopCommand)o;
+			PopCommand Command = (PopCommand)o;
 			lock(this._QueueReceiveLock)
 			{
 				this._MessageLog.Enqueue( e );
-				if( Temp.IsPriority == true )
+				if( Command.IsPriority == true )
 					this._ReceiveQueue.Enqueue(
 						new PopEventQueue.PopEvent( PopEventQueue.PopEvent.PopEventKind.Received, e ) );
 				Monitor.PulseAll( this._QueueReceiveLock );
@@ -403,11 +403,11 @@ namespace DRADETEC.Pop
 		/// <param name="e"></param>
 		private void AddSendEvent( object o, MessageArgs e )
 		{
-			PopCommand Temp = (PopCommand)o;
+			PopCommand Command = (PopCommand)o;
 			lock(this._QueueReceiveLock)
 			{
 				this._MessageLog.Enqueue( e );
-				if( Temp.IsPriority == true )
+				if( Command.IsPriority == true )
 					this._ReceiveQueue.Enqueue(
 						new PopEventQueue.PopEvent( PopEventQueue.PopEvent.PopEventKind.Sent, e ) );
 				Monitor.PulseAll( this._QueueReceiveLock );

@@ -14,9 +14,9 @@ namespace Mail.Pop.Command
 
 		private List<string> capabilities;
 
-		public CapabilitySupport IsCommandSupported(PopCommand e)
+		public CapabilitySupport IsCommandSupported(PopCommand command)
 		{
-			if(e is ListCommand || e is DeleteCommand || e is PopNoopCommand || e is PopQuitCommand || e is RetrieveCommand || e is PopResetCommand)
+			if(command is ListCommand || command is DeleteCommand || command is PopNoopCommand || command is PopQuitCommand || command is RetrieveCommand || command is PopResetCommand)
 			{
 				return(CapabilitySupport.Support);
 			}
@@ -27,19 +27,19 @@ namespace Mail.Pop.Command
 			}
 
 			string commandName = null;
-			if(e is CapabilityCommand)
+			if(command is CapabilityCommand)
 			{
 				commandName = "CAPA";
 			}
-			if(e is TopCommand)
+			if(command is TopCommand)
 			{
 				commandName = "TOP";
 			}
-			if(e is UidlCommand)
+			if(command is UidlCommand)
 			{
 				commandName = "UIDL";
 			}
-			if(e is StlsCommand)
+			if(command is StlsCommand)
 			{
 				commandName = "STLS";
 			}

@@ -15,8 +15,8 @@ namespace Mail.Pop.Command
 		/// 生成
 		/// </summary>
 		/// <param name="No">削除するメール番号</param>
-		/// <param name="OnReceive"></param>
-		public DeleteCommand(int No, bool OnReceive):base(OnReceive,false)
+		/// <param name="IsPriority"></param>
+		public DeleteCommand(int No, bool IsPriority):base(IsPriority,false)
 		{
 			MailNumber = No;
 		}

@@ -49,10 +49,10 @@ namespace Mail.Pop.Command
 			public readonly PopEventKind Kind;
 			public readonly DRADETEC.Net.MessageArgs Args;
 
-			public PopEvent( PopEventKind flg, DRADETEC.Net.MessageArgs arg )
+			public PopEvent( PopEventKind kind, DRADETEC.Net.MessageArgs args )
 			{
-				this.Kind	= flg;
-				this.Args	= arg;
+				this.Kind	= kind;
+				this.Args	= args;
 			}
 
 			/// <summary>

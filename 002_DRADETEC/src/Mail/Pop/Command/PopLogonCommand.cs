@@ -42,20 +42,20 @@ namespace Mail.Pop.Command {
         }
         private DRADETEC.Net.IPopLogon Logon;
         protected override void Execute() {
-            string LastSendData = null;
+            string LastReceiveData = null;
             bool NextLine;
             //終了要求通信
             do {
-                NextLine = Logon.Exit(LastSendData, out string SendData);
+                NextLine = Logon.Exit(LastReceiveData, out string SendData);
                 //通信データ送信
                 try {
-                    LastSendData = Execute(SendData, "\r\n");
+                    LastReceiveData = Execute(SendData, "\r\n");
                 } catch (DRADETEC.Net.NetworkException) {
                     Successful = true;
                     break;
                 }
                 //応答データがNULLの場合は終了
-                if (LastSendData != null) {
+                if (LastReceiveData != null) {
                     continue;
                 } else {
                     Successful = true;
@@ -68,16 +68,16 @@ namespace Mail.Pop.Command {
         public PopResetCommand() : base(false, false) {
         }
         protected override void Execute() {
-            string SendData = Execute("RSET ", "\r\n");
-            Successful = !SendData.StartsWith("+OK");
+            string Response = Execute("RSET ", "\r\n");
+            Successful = !Response.StartsWith("+OK");
         }
     }
     internal class PopNoopCommand : PopCommand {
         public PopNoopCommand() : base(true, false) {
         }
         protected override void Execute() {
-            string SendData = Execute("NOOP ", "\r\n");
-            Successful = SendData == null;
+            string Response = Execute("NOOP ", "\r\n");
+            Successful = Response == null;
         }
     }
 }

@@ -12,7 +12,7 @@ namespace Mail.Pop.Command
 	{
 		private const int ReceiveBufferSize = 10240;
 
-		protected readonly int InitialBufferSize;
+		protected readonly int MailNumber;
 		private readonly int mMessageSize;
 
 		private byte[] mBody;
@@ -60,9 +60,9 @@ namespace Mail.Pop.Command
 			get{ return this.mBody; }
 		}
 
-		public PopMultilineCommand( int initialBufferSize, int messageSize, bool isPriority ):base( isPriority, true )
+		public PopMultilineCommand( int mailNumber, int messageSize, bool isPriority ):base( isPriority, true )
 		{
-			this.InitialBufferSize	= initialBufferSize;
+			this.MailNumber	= mailNumber;
 			this.mMessageSize		= messageSize;
 			this.mBody				= null;
 			this.mLength			= 0;

@@ -2,15 +2,15 @@ namespace Mail.Pop.Command
 {
 	class RetrieveCommand : PopMultilineCommand
 	{
-		public RetrieveCommand(int mid, int size, bool isContinous)
-			: base(mid, size, isContinous)
+		public RetrieveCommand(int mailNumber, int size, bool isPriority)
+			: base(mailNumber, size, isPriority)
 		{ }
 
 		#region PopCommand メンバ
 
 		protected override void Execute()
 		{
-			Execute("RETR " + InitialBufferSize.ToString(), null);
+			Execute("RETR " + MailNumber.ToString(), null);
 			Successful = !ReceiveBody();
 		}
 

@@ -2,12 +2,12 @@ namespace Mail.Pop.Command
 {
 	internal class TopCommand : PopMultilineCommand
 	{
-		public TopCommand(int s , int l, bool t) : base(s , l, t)
+		public TopCommand(int mailNumber , int size, bool isPriority) : base(mailNumber , size, isPriority)
 		{}
 
 		protected override void Execute()
 		{
-			base.Execute("TOP " + InitialBufferSize + " 0", null);
+			base.Execute("TOP " + MailNumber + " 0", null);
 			Successful = ReceiveBody()==false;
 		}
 
