@@ -40,19 +40,19 @@ namespace DRADETEC.Reader
 			MemoryStream content = ReadPart(SplitData,false);
 
 			//文末の CRLFを削除
-			byte[] peek2 = new byte[2];
+			byte[] tail = new byte[2];
 
 			if (2 <= content.Length)
 			{
 				content.Position = content.Length - 2;
-				content.Read(peek2,0,2);
+				content.Read(tail,0,2);
 
-				if((peek2[0] == (int)'\r') && (peek2[1] == (int)'\n'))
+				if((tail[0] == '\r') && (tail[1] == '\n'))
 				{
-					byte[] peek1 = new byte[content.Length - 2];
+					byte[] trimmed = new byte[content.Length - 2];
 					content.Position = 0;
-					content.Read(peek1,0,peek1.Length);
-					content = new MemoryStream(peek1);
+					content.Read(trimmed,0,trimmed.Length);
+					content = new MemoryStream(trimmed);
 					content.Position = 0;
 				}
 			}
@@ -64,52 +64,52 @@ namespace DRADETEC.Reader
 		{
 			MemoryStream Data = new MemoryStream();
 			byte[] buffer = new byte [BUFFER_SIZE];
-			bool step = false;
+			bool finished = false;
 			
-			int b, d;
+			int lineLength, length;
 
-			while (step == false)
+			while (finished == false)
 			{
 				buffer = new byte[BUFFER_SIZE];
 
-				b = 0;
-				d = 0;
+				lineLength = 0;
+				length = 0;
 
 				int peek;
 
 				while((peek = source.ReadByte()) != -1)
 				{
-					if (d == buffer.Length)
-						System.Array.Resize(ref buffer, d * 2);
-					buffer[d] = (byte)peek;
-					d ++;
-					b ++;
+					if (length == buffer.Length)
+						System.Array.Resize(ref buffer, length * 2);
+					buffer[length] = (byte)peek;
+					length ++;
+					lineLength ++;
 
 					//改行
-					if(((int)peek == (int)'\n') && 
-						(2 <= d) &&
-						(buffer[d-2] == (int)'\r'))
+					if((peek == '\n') && 
+						(2 <= length) &&
+						(buffer[length-2] == '\r'))
 					{
-						b -= 2;
+						lineLength -= 2;
 						break;
 					}
 				}
 
 				if(peek == -1)
 				{
-					step = true;
+					finished = true;
 				}
 
 				//空白行検出
-				if ((ReadAll) && (b != SplitData.Length))
+				if ((ReadAll) && (lineLength != SplitData.Length))
 				{
-					Data.Write(buffer, 0, d);
+					Data.Write(buffer, 0, length);
 				}
 				else
 				{
-					if (b < SplitData.Length)
+					if (lineLength < SplitData.Length)
 					{
-						Data.Write(buffer, 0, d);
+						Data.Write(buffer, 0, length);
 					}
 					else
 					{
@@ -127,18 +127,18 @@ namespace DRADETEC.Reader
 						//パターンを含まなかった
 						if (hit == false)
 						{
-							Data.Write(buffer, 0, d);
+							Data.Write(buffer, 0, length);
 						}
 						else
 						{
 							Data.Position = 0;
-							last_split = new byte[b];
-							for(int lc=0;lc<b;lc++)
+							last_split = new byte[lineLength];
+							for(int lc=0;lc<lineLength;lc++)
 							{
 								last_split[lc] = buffer[lc];
 							}
 
-							step = true;
+							finished = true;
 						}
 					}
 				}

@@ -18,18 +18,18 @@ namespace DRADETEC.Reader
 		/// <summary>
 		/// Fileを追加
 		/// </summary>
-		/// <param name="o"></param>
-		internal void AddFile(File o)
+		/// <param name="file"></param>
+		internal void AddFile(File file)
 		{
-			List.Add(o);
+			List.Add(file);
 		}
 		/// <summary>
 		/// Fileを追加
 		/// </summary>
-		/// <param name="o"></param>
-		internal void AddFiles(FileCollection o)
+		/// <param name="files"></param>
+		internal void AddFiles(FileCollection files)
 		{
-			foreach(File Info in o)
+			foreach(File Info in files)
 			{
 				List.Add(Info);
 			}
@@ -113,7 +113,7 @@ namespace DRADETEC.Reader
 		public byte[] GetData( int Start, int Length )
 		{
 			Decoding();
-			BinaryReader Reader = new BinaryReader( ( Stream )_DecodeData );
+			BinaryReader Reader = new BinaryReader( _DecodeData );
 			Reader.BaseStream.Position = Start;
 			return Reader.ReadBytes( Length );
 		}

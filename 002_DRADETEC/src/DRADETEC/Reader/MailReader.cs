@@ -62,17 +62,17 @@ namespace DRADETEC.Reader
 				if (header_only)
 					return null;
 
-				FileCollection peek = new FileCollection();
+				FileCollection files = new FileCollection();
 
 				if (ct.Types == ContentType.MIMETypes.Multipart)
 				{
-					peek.AddFiles(parts.AllFiles);
+					files.AddFiles(parts.AllFiles);
 				}
 
 				if (file != null)
-					peek.AddFile(file);
+					files.AddFile(file);
 
-				return peek;
+				return files;
 			}
 		}
 
@@ -81,17 +81,17 @@ namespace DRADETEC.Reader
 		{
 			get
 			{
-				int peek = 0;
+				int count = 0;
 
 				if (ct.Types == ContentType.MIMETypes.Multipart)
 				{
-					peek += parts.TotalFileCount;
+					count += parts.TotalFileCount;
 				}
 
 				if (file != null)
-					peek ++;
+					count ++;
 
-				return peek;
+				return count;
 			}
 		}
 
@@ -236,9 +236,9 @@ namespace DRADETEC.Reader
 			//各パート
 			while ((source.Position < source.Length) && (splitter.HasNextPart))
 			{
-				MemoryStream peek = splitter.ReadPart(part_begin);
+				MemoryStream part = splitter.ReadPart(part_begin);
 
-				MailReader mail = new MailReader(peek, header_only);
+				MailReader mail = new MailReader(part, header_only);
 
 				parts.AddPart(mail);
 			}

@@ -39,14 +39,14 @@ namespace DRADETEC.Reader
 		{
 			get
 			{
-				FileCollection peek = new FileCollection();
+				FileCollection files = new FileCollection();
 
 				foreach (MailReader item in List)
 				{
-					peek.AddFiles(item.FileCollection);
+					files.AddFiles(item.FileCollection);
 				}
 
-				return peek;
+				return files;
 			}
 		}
 
@@ -56,9 +56,9 @@ namespace DRADETEC.Reader
 			{
 				foreach (MailReader item in List)
 				{
-					MailReader peek = item.FirstTextPart;
-					if (peek != null)
-						return peek;
+					MailReader textPart = item.FirstTextPart;
+					if (textPart != null)
+						return textPart;
 				}
 
 				return null;

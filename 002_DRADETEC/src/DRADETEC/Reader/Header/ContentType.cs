@@ -136,9 +136,9 @@ namespace DRADETEC.Reader.Header
 
 			if(!m.Success) return;
 
-			string typem = m.Groups["Type"].Value;
+			string type = m.Groups["Type"].Value;
 
-			switch(typem.ToLower())
+			switch(type.ToLower())
 			{
 				case "text":
 					types = MIMETypes.Text;
@@ -183,7 +183,7 @@ namespace DRADETEC.Reader.Header
 
 			m = ELEMENT_SPLITTER.Match(data + ";");
 
-			HeaderLineList prs = new HeaderLineList();
+			HeaderLineList parameters = new HeaderLineList();
 
 			while(m.Success)
 			{
@@ -194,25 +194,25 @@ namespace DRADETEC.Reader.Header
 					index = Int32.Parse(m.Groups["NUMBER"].Value);
 				}
 
-				bool is_lung = m.Groups["LUNG"].Value.Equals("*");
+				bool is_encoded = m.Groups["LUNG"].Value.Equals("*");
 
-				ParameterPart pr = new ParameterPart(index, is_lung, m.Groups["SubData"].Value);
+				ParameterPart part = new ParameterPart(index, is_encoded, m.Groups["SubData"].Value);
 
-				prs.Add(m.Groups["Name"].Value,pr);
+				parameters.Add(m.Groups["Name"].Value,part);
 
 				m = m.NextMatch();
 			}
 
-			charset = prs.Add("charset", charset);
-			boundary = prs.Add("boundary", boundary);
-			name = prs.Add("name", name);
+			charset = parameters.Add("charset", charset);
+			boundary = parameters.Add("boundary", boundary);
+			name = parameters.Add("name", name);
 
 			//パートタイプなら
 			if (subtype.ToLower().Equals("partial"))
 			{
-				part_number = Int32.Parse(prs.Add("number", "0"));
-				part_total = Int32.Parse(prs.Add("total", "0"));
-				part_id = prs.Add("id", part_id);
+				part_number = Int32.Parse(parameters.Add("number", "0"));
+				part_total = Int32.Parse(parameters.Add("total", "0"));
+				part_id = parameters.Add("id", part_id);
 			}
 		}
 
@@ -244,7 +244,7 @@ namespace DRADETEC.Reader.Header
 
 			d = ELEMENT_SPLITTER.Match(d.Groups["PRAMETER"].Value + ";");
 
-			HeaderLineList prs = new HeaderLineList();
+			HeaderLineList parameters = new HeaderLineList();
 
 			while(d.Success)
 			{
@@ -255,16 +255,16 @@ namespace DRADETEC.Reader.Header
 					index = Int32.Parse(d.Groups["NUMBER"].Value);
 				}
 
-				bool is_lung = d.Groups["LUNG"].Value.Equals("*");
+				bool is_encoded = d.Groups["LUNG"].Value.Equals("*");
 
-				ParameterPart pr = new ParameterPart(index, is_lung, d.Groups["SubData"].Value);
+				ParameterPart part = new ParameterPart(index, is_encoded, d.Groups["SubData"].Value);
 
-				prs.Add(d.Groups["Name"].Value,pr);
+				parameters.Add(d.Groups["Name"].Value,part);
 
 				d = d.NextMatch();
 			}
 
-			filename = prs.Add("filename", filename);
+			filename = parameters.Add("filename", filename);
 		}
 	}
 }

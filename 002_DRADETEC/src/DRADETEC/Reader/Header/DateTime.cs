@@ -77,21 +77,21 @@ namespace DRADETEC.Reader.Header
 					"r"
 						};
 
-			System.DateTime peek;
+			System.DateTime result;
 
 			try
 			{
-				peek = System.DateTime.ParseExact(source, DateFormats,
+				result = System.DateTime.ParseExact(source, DateFormats,
 					System.Globalization.DateTimeFormatInfo.InvariantInfo,
 					System.Globalization.DateTimeStyles.None);
 			}
 			catch
 			{
 				error = true;
-				peek = Time;
+				result = Time;
 			}
 
-			return peek;
+			return result;
 		}
 	}
 }

@@ -29,19 +29,19 @@ namespace DRADETEC.Reader.Header
 		/// <summary>
 		/// パラメータを追加する
 		/// </summary>
-		/// <param name="s"></param>
-		public void AddPart( ParameterPart s )
+		/// <param name="Part"></param>
+		public void AddPart( ParameterPart Part )
 		{
 			for(int index = 0; index < this._Params.Count; index ++)
 			{
-				if( s.Order < ( (ParameterPart)this._Params[index] ).Order )
+				if( Part.Order < ( (ParameterPart)this._Params[index] ).Order )
 				{
-					this._Params.Insert( index, s );
+					this._Params.Insert( index, Part );
 					return;
 				}
 			}
 			//ここに来たら、挿入する位置は見つからなかった
-			this._Params.Add( s );
+			this._Params.Add( Part );
 		}
 
 		/// <summary>
@@ -70,9 +70,9 @@ namespace DRADETEC.Reader.Header
 			{
 				// 文字コードのパターンがないので
 				// そのまま文字列を後ろに繋げるだけ
-				foreach( ParameterPart s in this._Params )
+				foreach( ParameterPart Part in this._Params )
 				{
-					Result += HeaderString.HeaderDecode( s.Value );
+					Result += HeaderString.HeaderDecode( Part.Value );
 				}
 			}
 
@@ -100,8 +100,8 @@ namespace DRADETEC.Reader.Header
 				if( !mat.Success )
 					return s;
 				byte[] DecodeData = System.Text.Encoding.ASCII.GetBytes( mat.Groups[ "DATA" ].Value );
-				ITransferTarget funcObj = new QuotedPrintableEncoding( '%' );
-				byte[] Result = funcObj.CTE2Encoding( DecodeData );
+				ITransferTarget decoder = new QuotedPrintableEncoding( '%' );
+				byte[] Result = decoder.CTE2Encoding( DecodeData );
 				MeStream.Write( Result, 0, Result.Length );
 				if( mat.Groups[ "CODE" ].Value.Length != 0 )
 				{
