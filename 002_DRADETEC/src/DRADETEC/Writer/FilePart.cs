@@ -79,14 +79,13 @@ namespace DRADETEC.Writer
 
 		public System.IO.Stream GetBodyStream()
 		{
-			System.IO.MemoryStream e = new System.IO.MemoryStream();
-			System.IO.StreamWriter writer = new System.IO.StreamWriter(e, System.Text.Encoding.GetEncoding(MailWriter.DefaultCharset));
+			System.IO.MemoryStream stream = new System.IO.MemoryStream();
+			System.IO.StreamWriter writer = new System.IO.StreamWriter(stream, System.Text.Encoding.GetEncoding(MailWriter.DefaultCharset));
 			writer.NewLine = MailDefaults.NewLine;
-			string work = transfer.Encoding2CTEString(file.Data());
-			writer.WriteLine(work);
+			writer.WriteLine(transfer.Encoding2CTEString(file.Data()));
 			writer.Flush();
-			e.Position = 0;
-			return e;
+			stream.Position = 0;
+			return stream;
 		}
 
 		#endregion
@@ -125,15 +124,15 @@ namespace DRADETEC.Writer
 
 		class IOFile : FileDataBase
 		{
-			System.IO.FileInfo iof;
+			System.IO.FileInfo info;
 			public IOFile(string FileName)
 			{
-				iof = new System.IO.FileInfo(FileName);
-				this.FileName = iof.Name;
+				info = new System.IO.FileInfo(FileName);
+				this.FileName = info.Name;
 			}
 			public override byte[] Data()
 			{
-				using (System.IO.FileStream stream = new System.IO.FileStream(iof.FullName, System.IO.FileMode.Open, System.IO.FileAccess.Read))
+				using (System.IO.FileStream stream = new System.IO.FileStream(info.FullName, System.IO.FileMode.Open, System.IO.FileAccess.Read))
 				using (System.IO.BinaryReader reader = new System.IO.BinaryReader(stream))
 				{
 					return reader.ReadBytes((int)stream.Length);

@@ -24,9 +24,9 @@ namespace DRADETEC.Writer {
             }
         }
         public void Remove(string Address) {
-            for (int CLI = base.List.Count - 1; 0 <= CLI; CLI += -1) {
-                if (((string)base.List[CLI]).Equals(Address)) {
-                    base.List.RemoveAt(CLI);
+            for (int Index = base.List.Count - 1; 0 <= Index; Index += -1) {
+                if (((string)base.List[Index]).Equals(Address)) {
+                    base.List.RemoveAt(Index);
                 }
             }
         }

@@ -93,8 +93,7 @@ namespace DRADETEC.Writer {
         /// <summary>設定された各項目値からメールヘッダとメール本文をでバイト配列にして返す</summary>
         /// <returns>素のメールデータ</returns>
         public byte[] ToArray() {
-            MemoryStream Stream = (MemoryStream)GetData();
-            return Stream.ToArray();
+            return ((MemoryStream)GetData()).ToArray();
         }
         /// <summary>指定したデータストリームから、指定したデータストリームにデータを移し替える<para>移し替え後にはストリームのポジションは＝ストリームの長さとなる</para></summary>
         /// <param name="Stream1">コピー元のデータストリーム</param>
@@ -109,25 +108,25 @@ namespace DRADETEC.Writer {
         /// <returns>生成したID</returns>
         private string MessageIdCreate() {
             //ランダムバイト値で簡易IDを生成（続けて作っても同じ値にならないように、毎回ちがう種を使う）
-            Random num = new Random(Guid.NewGuid().GetHashCode());
+            Random Rand = new Random(Guid.NewGuid().GetHashCode());
             byte[] Code = new byte[10];
-            num.NextBytes(Code);
+            Rand.NextBytes(Code);
             //年月日時分秒＋ランダムID＋＠＋コンピュータ名で一意性を確保する
             //ただし＠以後メールアドレスとして表現できるようするため「-」は削ること
-            string ap = DateTime.Now.ToString("yyyyMMddHHmmss") + "_" + BitConverter.ToString(Code).ToLower().Replace("-", "");
-            ap += "@" + System.Environment.MachineName.Replace("-", string.Empty);
+            string Id = DateTime.Now.ToString("yyyyMMddHHmmss") + "_" + BitConverter.ToString(Code).ToLower().Replace("-", "");
+            Id += "@" + System.Environment.MachineName.Replace("-", string.Empty);
             //<年月日時分秒_ランダム値@コンピュータ名>
-            return "<" + ap + ">";
+            return "<" + Id + ">";
         }
         /// <summary>メール本文内のDateを生成して、返す</summary>
         /// <returns>生成したDate値</returns>
         private string DateCreate() {
             // 公開日付時刻情報を取得
             DateTime now = DateTime.Now;
-            string go = now.ToString("r");
+            string Date = now.ToString("r");
             //GMTを実際の時差(+0900など)にする
-            go = go.Replace("GMT", now.ToString("zzz").Replace(":", ""));
-            return go;
+            Date = Date.Replace("GMT", now.ToString("zzz").Replace(":", ""));
+            return Date;
         }
         internal static string DefaultCharset = "iso-2022-jp";
     }

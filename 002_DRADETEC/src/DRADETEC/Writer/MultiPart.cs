@@ -74,10 +74,10 @@ namespace DRADETEC.Writer {
         /// <returns>多分ユニークな文字列</returns>
         private string GetBoundary() {
             //乱数を初期化（続けて作っても同じ値にならないように、毎回ちがう種を使う）
-            Random num = new Random(Guid.NewGuid().GetHashCode());
+            Random Rand = new Random(Guid.NewGuid().GetHashCode());
             byte[] Code = new byte[10];
             //配列にランダム値を格納
-            num.NextBytes(Code);
+            Rand.NextBytes(Code);
             return "----=_NextPart_" + BitConverter.ToString(Code).ToLower().Replace("-", "");
         }
     }

@@ -169,11 +169,11 @@ namespace DRADETEC.Writer
 		/// <summary>
 		/// このメソッドは、Contentのcharsetから、Content-Transfer-Encodingを自動的に決定するために使われます。
 		/// </summary>
-		/// <param name="e">チェックするタイプを渡します</param>
+		/// <param name="charset">チェックするタイプを渡します</param>
 		/// <returns>ITransferTarget</returns>
-		private ITransferTarget ContentTypeToDefaultCTEConvert( Charsets e )
+		private ITransferTarget ContentTypeToDefaultCTEConvert( Charsets charset )
 		{
-			switch( e )
+			switch( charset )
 			{
 				case Charsets.ShiftJIS:
 				case Charsets.UTF8:

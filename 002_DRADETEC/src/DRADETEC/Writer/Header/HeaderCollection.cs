@@ -11,10 +11,10 @@ namespace DRADETEC.Writer.Header
 
 		internal void Add( HeaderString Data )
 		{
-			HeaderString hstr = HeaderItem( Data.Name );
-			if( hstr != null )
+			HeaderString existing = HeaderItem( Data.Name );
+			if( existing != null )
 			{
-				hstr.SetData( Data.Data );
+				existing.SetData( Data.Data );
 			}
 			else
 			{
@@ -31,11 +31,11 @@ namespace DRADETEC.Writer.Header
 		{
 			HeaderCode = HeaderCode.ToLower();
 
-			foreach( DRADETEC.Writer.Header.HeaderString ops in this.List )
+			foreach( DRADETEC.Writer.Header.HeaderString header in this.List )
 			{
-				if( ops.LowerName.Equals( HeaderCode ) )
+				if( header.LowerName.Equals( HeaderCode ) )
 				{
-					return ops;
+					return header;
 				}
 			}
 
@@ -48,11 +48,11 @@ namespace DRADETEC.Writer.Header
 			{
 				HeaderCode = HeaderCode.ToLower();
 
-				foreach( HeaderString ops in this.List )
+				foreach( HeaderString header in this.List )
 				{
-					if( ops.LowerName.Equals( HeaderCode ) )
+					if( header.LowerName.Equals( HeaderCode ) )
 					{
-						return ops.Data;
+						return header.Data;
 					}
 				}
 

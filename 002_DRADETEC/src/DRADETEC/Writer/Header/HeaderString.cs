@@ -39,14 +39,13 @@ namespace DRADETEC.Writer.Header {
             //この時、他方が半角で他方が全角などの混在している場合は、指定サイズ以下の範囲で分割する
             //新しい改行位置はタブで表現する
             string FStr = DataBuf.Replace(MailDefaults.FoldingWhitespace, "\t");
-            foreach (string Temper in FStr.Split('\t')) {
-                if (0 != Temper.Length) {
-                    AryList.AddRange(HeaderEncode(Temper, 72 - NameBuf.Length - 3));
+            foreach (string Part in FStr.Split('\t')) {
+                if (0 != Part.Length) {
+                    AryList.AddRange(HeaderEncode(Part, 72 - NameBuf.Length - 3));
                 }
             }
             //改行文字付きでヘッダ要素を連結する
-            string[] Temp = (String[])AryList.ToArray(typeof(string));
-            EncodeDataBuf = String.Join(MailDefaults.NewLine + MailDefaults.FoldingWhitespace, Temp);
+            EncodeDataBuf = String.Join(MailDefaults.NewLine + MailDefaults.FoldingWhitespace, (String[])AryList.ToArray(typeof(string)));
         }
         /// <summary>文字列をBASE-64符号化する</summary>   
         ///<param name="Text">符号化する文字列</param> 
@@ -95,10 +94,10 @@ namespace DRADETEC.Writer.Header {
             //文字コード判定された文字列の配列をループ
             ArrayList JoinedAry = new ArrayList();
             for (int Cnt = 0; Cnt < Aryli.Count - 1; Cnt++) {
-                ExString Fir = (ExString)Aryli[Cnt];
-                Fir.NextJoin((ExString)Aryli[Cnt + 1]);
-                if (Fir.Source.Length != 0) {
-                    JoinedAry.Add(Fir);
+                ExString Current = (ExString)Aryli[Cnt];
+                Current.NextJoin((ExString)Aryli[Cnt + 1]);
+                if (Current.Source.Length != 0) {
+                    JoinedAry.Add(Current);
                 }
             }
             JoinedAry.Add(Aryli[Aryli.Count - 1]);
@@ -155,8 +154,8 @@ namespace DRADETEC.Writer.Header {
                 }
                 return DataBuf;
             } }
-            public ExString(string s, Encoding Encoding) {
-                SourceBuf = s;
+            public ExString(string Text, Encoding Encoding) {
+                SourceBuf = Text;
                 this.Encoding = Encoding;
                 JISWord = (MailDefaults.JisEncoding.GetByteCount(SourceBuf) != SourceBuf.Length);
             }
@@ -176,10 +175,10 @@ namespace DRADETEC.Writer.Header {
             public ExString[] CutString(int MaxByte, int StartLength) {
                 int WorkLength;
                 ArrayList CutedAry;
-                string Ltmpstr;
+                string Piece;
                 char AddedChar;
-                ExString Tmp1;
-                ExString Tmp2;
+                ExString CutPart;
+                ExString LastPart;
                 //文字列がJISではない場合はそのまま返す
                 if (!JISWord) {
                     ExString[] Array = new ExString[1];
@@ -189,29 +188,29 @@ namespace DRADETEC.Writer.Header {
                 //比較文字列WorkLengthに文字設定値StartLengthを代入、Wordsに文字ごとに分解したSourceを代入
                 WorkLength = StartLength;
                 CutedAry = new ArrayList();
-                Ltmpstr = string.Empty;
+                Piece = string.Empty;
                 //指定文字コードでバイト配列化した結果の配列をループ
                 foreach (char work in SourceBuf) {
                     AddedChar = work;
                     //文字列を指定文字コードでバイト配列化して長さを測り、比較文字列より長い場合
-                    if ((WorkLength < EncodeWord(Ltmpstr + AddedChar, Encoding).Length)) {
+                    if ((WorkLength < EncodeWord(Piece + AddedChar, Encoding).Length)) {
                         //指定文字コードで比較文字列未満となるように文字を切り出す
-                        Tmp1 = new ExString(Ltmpstr, Encoding);
-                        Tmp1.JISWord = JISWord;
-                        if (Ltmpstr.Length != 0) {
-                            CutedAry.Add(Tmp1);
+                        CutPart = new ExString(Piece, Encoding);
+                        CutPart.JISWord = JISWord;
+                        if (Piece.Length != 0) {
+                            CutedAry.Add(CutPart);
                         }
-                        Ltmpstr = string.Empty;
+                        Piece = string.Empty;
                         //比較文字列のサイズを変動
                         WorkLength = MaxByte;
                     }
-                    Ltmpstr = Ltmpstr + AddedChar;
+                    Piece = Piece + AddedChar;
                 }
                 //文字列長が０以外の時
-                if (0 != Ltmpstr.Length) {
-                    Tmp2 = new ExString(Ltmpstr, Encoding);
-                    Tmp2.JISWord = JISWord;
-                    CutedAry.Add(Tmp2);
+                if (0 != Piece.Length) {
+                    LastPart = new ExString(Piece, Encoding);
+                    LastPart.JISWord = JISWord;
+                    CutedAry.Add(LastPart);
                 }
                 return (ExString[])CutedAry.ToArray(typeof(ExString));
             }
