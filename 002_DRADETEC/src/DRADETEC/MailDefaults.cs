@@ -8,9 +8,9 @@ namespace DRADETEC
 	/// </summary>
 	internal class MailDefaults
 	{
-		private const string MailDa	= @"\w!#\$%&'\*\+\-/=\?\^_`\{\|\}\~";
-		private const string Mail_add	= MailDa + @"\(\)\<\>\[\]:;@\.";
-		private const string Mail_da	= "\"([" + Mail_add + @"]|\\ |\\""|\\\\)*""";
+		private const string AtomCharacters	= @"\w!#\$%&'\*\+\-/=\?\^_`\{\|\}\~";
+		private const string QuotedCharacters	= AtomCharacters + @"\(\)\<\>\[\]:;@\.";
+		private const string QuotedString	= "\"([" + QuotedCharacters + @"]|\\ |\\""|\\\\)*""";
 
 		internal static string JisEncodingName;		// iso-2022-jp で使う変数
 		internal static Encoding JisEncoding;		// iso-2022-jpエンコーディング
@@ -52,13 +52,13 @@ namespace DRADETEC
 			JisEncoding			= System.Text.Encoding.GetEncoding( JisEncodingName );
 
 			ShiftJisEncodingName			= "sjis";
-			ShiftJisEncoding		= System.Text.Encoding.GetEncoding( "sjis" );
+			ShiftJisEncoding		= System.Text.Encoding.GetEncoding( ShiftJisEncodingName );
 
 			MailAddressPattern = "^([_MAS_]+(\\.[_MAS_]+)*|_MASQ_)@[\\w-]+(\\.[\\w-]+)+";
 			MailAddressPattern = MailAddressPattern.Replace( "_MAS_",
-				@"\w!#\$%&'\*\+\-/=\?\^_`\{\|\}\~" );
+				AtomCharacters );
 			MailAddressPattern = MailAddressPattern.Replace( "_MASQ_",
-				"\"([\\w!#\\$%&'\\*\\+\\-/=\\?\\^_`\\{\\|\\}\\~\\(\\)\\<\\>\\[\\]:;@\\.]|\\\\ |\\\\\"|\\\\\\\\)*\"" );
+				QuotedString );
 		}
 	}
 }
