@@ -27,14 +27,14 @@ namespace DRADETEC.Net
 			return "EHLO " + Dns.GetHostName();
 		}
 
-		bool ISmtpLogon.Connection(string ResponseCode, out string NextCommand, out string NextCommandResponse)
+		bool ISmtpLogon.Connection(string ResponseCode, out string NextCommand, out string LogMessage)
 		{
 			switch (Status)
 			{
 				case 0:
 
 					NextCommand = "AUTH LOGIN";
-					NextCommandResponse = null;
+					LogMessage = null;
 					Status = 1;
 
 					return true;
@@ -45,14 +45,14 @@ namespace DRADETEC.Net
 					{
 						NextCommand =
 							System.Convert.ToBase64String(Encoding.ASCII.GetBytes(UserID));
-						NextCommandResponse = null;
+						LogMessage = null;
 						Status = 2;
 						return true;
 					}
 					else
 					{
 						NextCommand = null;
-						NextCommandResponse = null;
+						LogMessage = null;
 						Status = 4;
 					}
 
@@ -64,14 +64,14 @@ namespace DRADETEC.Net
 					{
 						NextCommand =
 							System.Convert.ToBase64String(Encoding.ASCII.GetBytes(Password));
-						NextCommandResponse = null;
+						LogMessage = null;
 						Status = 3;
 						return true;
 					}
 					else
 					{
 						NextCommand = null;
-						NextCommandResponse = null;
+						LogMessage = null;
 						Status = 4;
 					}
 
@@ -82,14 +82,14 @@ namespace DRADETEC.Net
 					if (ResponseCode.StartsWith("235"))
 					{
 						NextCommand = null;
-						NextCommandResponse = null;
+						LogMessage = null;
 						Status = 4;
 						Result = true;
 					}
 					else
 					{
 						NextCommand = null;
-						NextCommandResponse = null;
+						LogMessage = null;
 						Status = 4;
 					}
 
@@ -98,7 +98,7 @@ namespace DRADETEC.Net
 				default:
 
 					NextCommand = null;
-					NextCommandResponse = null;
+					LogMessage = null;
 
 					break;
 			}

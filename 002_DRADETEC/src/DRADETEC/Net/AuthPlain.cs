@@ -34,13 +34,13 @@ namespace DRADETEC.Net
 			return "EHLO " + Dns.GetHostName();
 		}
 
-		bool ISmtpLogon.Connection( string response, out string command, out string parameter )
+		bool ISmtpLogon.Connection( string response, out string command, out string logMessage )
 		{
 			switch( this.Step )
 			{
 				case 0:
 					command		= "AUTH PLAIN";
-					parameter	= null;
+					logMessage	= null;
 					this.Step	= 1;
 					return true;
 
@@ -49,14 +49,14 @@ namespace DRADETEC.Net
 					{
 						Encoding enc		= Encoding.ASCII;
 						command			= Convert.ToBase64String( enc.GetBytes( this.UserID + "\0" + this.UserID + "\0" + this.Password ) );
-						parameter		= null;
+						logMessage		= null;
 						this.Step		= 2;
 						return true;
 					}
 					else
 					{
 						command		= null;
-						parameter	= null;
+						logMessage	= null;
 						this.Step		= 3;
 						return false;
 					}
@@ -65,14 +65,14 @@ namespace DRADETEC.Net
 					if( response.StartsWith( "235" ) )
 					{
 						command		= null;
-						parameter	= null;
+						logMessage	= null;
 						this.Step		= 3;
 						this.Success	= true;
 					}
 					else
 					{
 						command		= null;
-						parameter	= null;
+						logMessage	= null;
 						this.Step		= 3;
 					}
 
@@ -80,7 +80,7 @@ namespace DRADETEC.Net
 
 				default:
 					command		= null;
-					parameter	= null;
+					logMessage	= null;
 					return false;
 			}
 		}

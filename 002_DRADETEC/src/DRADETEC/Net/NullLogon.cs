@@ -12,10 +12,10 @@ namespace DRADETEC.Net
 		}
 
 		bool ISmtpLogon.Connection(string ResponseCode, 
-			out string NextCommand, out string NextCommandResponse)
+			out string NextCommand, out string LogMessage)
 		{
 			NextCommand = null;
-			NextCommandResponse = null;
+			LogMessage = null;
 
 			return false;
 		}

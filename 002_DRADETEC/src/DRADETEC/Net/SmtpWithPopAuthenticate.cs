@@ -53,10 +53,10 @@ namespace DRADETEC.Net
 			return "EHLO " + System.Net.Dns.GetHostName();
 		}
 
-		bool ISmtpLogon.Connection(string ResponseCode, out string NextCommand, out string NextCommandResponse)
+		bool ISmtpLogon.Connection(string ResponseCode, out string NextCommand, out string LogMessage)
 		{
 			NextCommand = null;
-			NextCommandResponse = null;
+			LogMessage = null;
 			result = Client.CheckMail();
 
 			return false;
