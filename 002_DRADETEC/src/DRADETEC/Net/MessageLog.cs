@@ -52,7 +52,7 @@ namespace DRADETEC.Net
 		{
 			try
 			{
-				this._LockObject.AcquireReaderLock( -1 );
+				this._LockObject.AcquireReaderLock( Timeout.Infinite );
 				return ( this._LogArray.Count <= this._CurrentIndex );
 			}
 			finally
@@ -68,7 +68,7 @@ namespace DRADETEC.Net
 		{
 			try
 			{
-				this._LockObject.AcquireWriterLock( -1 );
+				this._LockObject.AcquireWriterLock( Timeout.Infinite );
 				this._CurrentIndex = 0;
 			}
 			finally
@@ -85,7 +85,7 @@ namespace DRADETEC.Net
 		{
 			try
 			{
-				this._LockObject.AcquireWriterLock( -1 );
+				this._LockObject.AcquireWriterLock( Timeout.Infinite );
 				this._LogArray.Add( e );
 				this._NewArrive = true;
 			}
@@ -103,7 +103,7 @@ namespace DRADETEC.Net
 		{
 			try
 			{
-				this._LockObject.AcquireWriterLock( -1 );
+				this._LockObject.AcquireWriterLock( Timeout.Infinite );
 				if(this._LogArray.Count <= this._CurrentIndex)
 				{
 					//もう取り出すものが無い
@@ -130,7 +130,7 @@ namespace DRADETEC.Net
 		{
 			try
 			{
-				this._LockObject.AcquireWriterLock( -1 );
+				this._LockObject.AcquireWriterLock( Timeout.Infinite );
 				this._LogArray.Clear();
 				this._CurrentIndex = 0;
 			}
