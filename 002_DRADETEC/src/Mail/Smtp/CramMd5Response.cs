@@ -24,9 +24,7 @@ namespace Mail.Smtp
 			byte[] binaryDigest = hmac.ComputeHash(nonceBin);
 
 			string sb = userId + " " + BitConverter.ToString(binaryDigest).ToLower().Replace("-" , "");
-			string responce = System.Convert.ToBase64String(Encoding.ASCII.GetBytes(sb));
-
-			return(responce);
+			return(System.Convert.ToBase64String(Encoding.ASCII.GetBytes(sb)));
 		}
 
 		private class HmacMd5 : KeyedHashAlgorithm

@@ -95,18 +95,18 @@ namespace Mail.Smtp.Command
 				retString = retString.Substring( line.Length );
 
 				int resCode;
-				bool lastLine;
+				bool continued;
 
 				if( this.IsAllNumeric( line, 0, 3 ) )
 				{
 					// 3桁の数字で始まる行の場合は特別扱い
 					resCode = int.Parse( line.Substring( 0, 3 ) );
-					lastLine = line[3] == '-';
+					continued = line[3] == '-';
 				}
 				else
 				{
 					resCode = ((ReplyEntry)this.mResult[this.mResult.Count-1]).ReplyNumber;
-					lastLine = true;
+					continued = true;
 				}
 
 				string msg = line.Substring( 4 );
@@ -117,7 +117,7 @@ namespace Mail.Smtp.Command
 					if( res.ReplyNumber == resCode )
 					{
 						res.AddMessage( msg );
-						res.IsContinued = lastLine;
+						res.IsContinued = continued;
 						tempResult = null;
 						break;
 					}
@@ -126,7 +126,7 @@ namespace Mail.Smtp.Command
 				if( tempResult != null )
 				{
 					tempResult.AddMessage( msg );
-					tempResult.IsContinued = lastLine;
+					tempResult.IsContinued = continued;
 					this.mResult.Add( tempResult );
 				}
 
