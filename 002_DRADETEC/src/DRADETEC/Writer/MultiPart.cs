@@ -62,12 +62,12 @@ namespace DRADETEC.Writer {
             return DataBuffer;
         }
         /// <summary>指定したデータストリームから、指定したデータストリームにデータを移し替える<para>移し替え後にはストリームのポジションは＝ストリームの長さとなる</para></summary>
-        /// <param name="Stream1">コピー元のデータストリーム</param>
-        /// <param name="Stream2">コピー先のデータストリーム</param>
-        private void CopyStream(Stream Stream1, Stream Stream2) {
-            BinaryReader Reader = new BinaryReader(Stream1);
-            BinaryWriter Writer = new BinaryWriter(Stream2);
-            Writer.Write(Reader.ReadBytes((int)Stream1.Length));
+        /// <param name="Source">コピー元のデータストリーム</param>
+        /// <param name="Destination">コピー先のデータストリーム</param>
+        private void CopyStream(Stream Source, Stream Destination) {
+            BinaryReader Reader = new BinaryReader(Source);
+            BinaryWriter Writer = new BinaryWriter(Destination);
+            Writer.Write(Reader.ReadBytes((int)Source.Length));
             Writer.Flush();
         }
         /// <summary>パートとパートを区切る境界文字列生成する</summary>
