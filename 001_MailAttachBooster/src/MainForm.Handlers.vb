@@ -20,7 +20,7 @@ Partial Public Class MainForm
     Private Sub btnExport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExport.Click
         Try
             Dim newFilePath As String
-            newFilePath = Path.Combine(txtExportPath.Text, "" & Format(Now, "yyyyMMddHHmmss") & "SendList.txt")
+            newFilePath = Path.Combine(txtExportPath.Text, Format(Now, "yyyyMMddHHmmss") & "SendList.txt")
             If Me.ExportTabFile(MyDBDataSet.SendList, newFilePath) Then
                 MessageBox.Show(newFilePath & "に送信リストを出力しました。")
             Else
@@ -60,7 +60,7 @@ Partial Public Class MainForm
     Private Sub ExportSendList()
         Try
             Dim dt As MyDBDataSet.SendListDataTable = MyDBDataSet.SendList
-            Dim newFilePath As String = Path.Combine(txtExportPath.Text, "" & Format(Now, "yyyyMMddHHmmss") & "SendList.txt")
+            Dim newFilePath As String = Path.Combine(txtExportPath.Text, Format(Now, "yyyyMMddHHmmss") & "SendList.txt")
             Using exportStream As New StreamWriter(newFilePath, False, Encoding.GetEncoding(932))
                 For Each ds As DataColumn In dt.Columns
                     exportStream.Write(ds.ColumnName & vbTab)
@@ -169,10 +169,10 @@ Partial Public Class MainForm
             Dim row As MyDBDataSet.SendListRow = DirectCast(DirectCast(grdSendList.Rows(e.RowIndex).DataBoundItem, DataRowView).Row, MyDBDataSet.SendListRow)
             If row.IsMessageIDNull Then
                 'まだ送ってなければ書き換えOK
-                DirectCast(grdSendList.Rows(e.RowIndex), DataGridViewRow).ReadOnly = False
+                grdSendList.Rows(e.RowIndex).ReadOnly = False
             Else
                 '書き換え禁止
-                DirectCast(grdSendList.Rows(e.RowIndex), DataGridViewRow).ReadOnly = True
+                grdSendList.Rows(e.RowIndex).ReadOnly = True
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -234,7 +234,7 @@ Partial Public Class MainForm
                     txtPopPort.Text = "995"
                 End If
                 If txtPopPort.Text <> "995" Then
-                    txtPopPort.Text = CStr(995)
+                    txtPopPort.Text = "995"
                 End If
             Else
                 If txtPopPort.Text = "" Then
@@ -242,7 +242,7 @@ Partial Public Class MainForm
                 End If
                 If txtPopPort.Text <> "110" Then
                     If MessageBox.Show("SSLを使わないPopポートは通常 110 番です。ポート番号を変更しますか？", "Smtpポートの確認", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                        txtPopPort.Text = CStr(110)
+                        txtPopPort.Text = "110"
                     End If
                 End If
             End If
@@ -273,7 +273,7 @@ Partial Public Class MainForm
             .AppendLine(My.Application.Info.ProductName)
             .AppendLine("Version " & My.Application.Info.Version.ToString())
             .AppendLine("CompanyName " & My.Application.Info.CompanyName)
-            .AppendLine(My.Application.Info.Copyright.ToString)
+            .AppendLine(My.Application.Info.Copyright)
             .AppendLine("========================================")
             .Append(GetVersions)
             .AppendLine("========================================")
@@ -373,7 +373,7 @@ Partial Public Class MainForm
             Dim filePath As String = Path.Combine(tempdir, Path.GetFileNameWithoutExtension(filepaths(0)) & ".zip")
             Dim outputStream As New FileStream(filePath, FileMode.Create, FileAccess.Write, FileShare.Write)
             Dim crc As New Crc32()
-            Dim s As New ZipOutputStream(DirectCast(outputStream, System.IO.Stream))
+            Dim s As New ZipOutputStream(outputStream)
             s.SetLevel(6)
             If pass.Length > 0 Then
                 s.Password = pass
@@ -529,7 +529,7 @@ Partial Public Class MainForm
             asm = Reflection.Assembly.GetExecutingAssembly()
             RefAsms = asm.GetReferencedAssemblies()
             For Each name In RefAsms
-                sb.AppendLine(name.Name.ToString & " " & name.Version.ToString)
+                sb.AppendLine(name.Name & " " & name.Version.ToString)
             Next
             Return sb.ToString
         Catch ex As Exception
