@@ -3,9 +3,9 @@ Partial Class MyDBDataSet
 
         Private Sub SendListDataTable_TableNewRow(ByVal sender As Object, ByVal e As System.Data.DataTableNewRowEventArgs) Handles Me.TableNewRow
             Try
-                Dim NewRow As SendListRow = e.Row
+                Dim row As SendListRow = e.Row
 
-                With NewRow
+                With row
 
                     ' Runs for every NewRow, including AddSendListRow, whose ItemArray then
                     ' overwrites these defaults.
