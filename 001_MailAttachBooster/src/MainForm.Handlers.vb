@@ -35,8 +35,8 @@ Partial Public Class MainForm
     Private Function ExportTabFile(ByRef dt As DataTable, ByVal filepath As String) As Boolean
         Try
             Using exportStream As New StreamWriter(filepath, False, Encoding.GetEncoding(932))
-                For Each ds As DataColumn In dt.Columns
-                    exportStream.Write(ds.ColumnName & vbTab)
+                For Each column As DataColumn In dt.Columns
+                    exportStream.Write(column.ColumnName & vbTab)
                 Next
                 exportStream.Write(vbCrLf)
                 For Each dr As DataRow In dt.Rows
@@ -62,8 +62,8 @@ Partial Public Class MainForm
             Dim dt As MyDBDataSet.SendListDataTable = MyDBDataSet.SendList
             Dim newFilePath As String = Path.Combine(txtExportPath.Text, Format(Now, "yyyyMMddHHmmss") & "SendList.txt")
             Using exportStream As New StreamWriter(newFilePath, False, Encoding.GetEncoding(932))
-                For Each ds As DataColumn In dt.Columns
-                    exportStream.Write(ds.ColumnName & vbTab)
+                For Each column As DataColumn In dt.Columns
+                    exportStream.Write(column.ColumnName & vbTab)
                 Next
                 exportStream.Write(vbCrLf)
                 For Each dr As DataRow In dt.Rows
@@ -98,42 +98,42 @@ Partial Public Class MainForm
 
     Private Sub btnOpenFileDialog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFile0.Click, btnFile1.Click, btnFile2.Click, btnFile3.Click, btnFile4.Click, btnFile5.Click, btnFile6.Click, btnFile7.Click, btnFile8.Click, btnFile9.Click, btnForFile0.Click, btnForFile1.Click, btnForFile2.Click, btnForFile3.Click, btnForFile4.Click, btnForFile5.Click, btnForFile6.Click, btnForFile7.Click, btnForFile8.Click, btnForFile9.Click
         Try
-            Dim openFileForm As New Hashtable
+            Dim pathBoxes As New Hashtable
             Dim openFileButton As Button = DirectCast(sender, Button)
-            openFileForm(btnImportPath) = txtImportPath
-            openFileForm(menuImport) = txtImportPath
-            openFileForm(btnFile0) = txtFile0
-            openFileForm(btnFile1) = txtFile1
-            openFileForm(btnFile2) = txtFile2
-            openFileForm(btnFile3) = txtFile3
-            openFileForm(btnFile4) = txtFile4
-            openFileForm(btnFile5) = txtFile5
-            openFileForm(btnFile6) = txtFile6
-            openFileForm(btnFile7) = txtFile7
-            openFileForm(btnFile8) = txtFile8
-            openFileForm(btnFile9) = txtFile9
-            openFileForm(btnForFile0) = File0
-            openFileForm(btnForFile1) = File1
-            openFileForm(btnForFile2) = File2
-            openFileForm(btnForFile3) = File3
-            openFileForm(btnForFile4) = File4
-            openFileForm(btnForFile5) = File5
-            openFileForm(btnForFile6) = File6
-            openFileForm(btnForFile7) = File7
-            openFileForm(btnForFile8) = File8
-            openFileForm(btnForFile9) = File9
+            pathBoxes(btnImportPath) = txtImportPath
+            pathBoxes(menuImport) = txtImportPath
+            pathBoxes(btnFile0) = txtFile0
+            pathBoxes(btnFile1) = txtFile1
+            pathBoxes(btnFile2) = txtFile2
+            pathBoxes(btnFile3) = txtFile3
+            pathBoxes(btnFile4) = txtFile4
+            pathBoxes(btnFile5) = txtFile5
+            pathBoxes(btnFile6) = txtFile6
+            pathBoxes(btnFile7) = txtFile7
+            pathBoxes(btnFile8) = txtFile8
+            pathBoxes(btnFile9) = txtFile9
+            pathBoxes(btnForFile0) = File0
+            pathBoxes(btnForFile1) = File1
+            pathBoxes(btnForFile2) = File2
+            pathBoxes(btnForFile3) = File3
+            pathBoxes(btnForFile4) = File4
+            pathBoxes(btnForFile5) = File5
+            pathBoxes(btnForFile6) = File6
+            pathBoxes(btnForFile7) = File7
+            pathBoxes(btnForFile8) = File8
+            pathBoxes(btnForFile9) = File9
 
             Dim ofd As New OpenFileDialog()
             ofd.Filter = "すべてのファイル (*.*)|*.*"
-            Dim folder As String = DirectCast(openFileForm(openFileButton), TextBox).Text
-            If Not IO.File.Exists(folder) Then
-                folder = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-                ofd.InitialDirectory = folder
+            Dim initialPath As String = DirectCast(pathBoxes(openFileButton), TextBox).Text
+            If Not IO.File.Exists(initialPath) Then
+                initialPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+                ofd.InitialDirectory = initialPath
             Else
-                ofd.FileName = folder
+                ofd.FileName = initialPath
             End If
             If ofd.ShowDialog() = DialogResult.OK Then
-                DirectCast(openFileForm(sender), TextBox).Text = ofd.FileName
+                DirectCast(pathBoxes(sender), TextBox).Text = ofd.FileName
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -343,24 +343,24 @@ Partial Public Class MainForm
 
     Public Function RowZip(ByVal filepaths() As String, ByRef row As MyDBDataSet.SendListRow) As String
         Try
-            Dim ZipPass As String = ""
-            If Not row.IsZipPassNull Then ZipPass = row.ZipPass
-            If ZipPass.Length = 0 And nudPassFromSendID.Value > 0 Then
+            Dim password As String = ""
+            If Not row.IsZipPassNull Then password = row.ZipPass
+            If password.Length = 0 And nudPassFromSendID.Value > 0 Then
                 row.ZipPass = row.SendID.ToString.Substring(0, CInt(nudPassFromSendID.Value))
-                ZipPass = row.ZipPass
+                password = row.ZipPass
             End If
-            If ZipPass.Length = 0 AndAlso txtZipPass.Text.Length > 0 Then
+            If password.Length = 0 AndAlso txtZipPass.Text.Length > 0 Then
                 Me.AppendLog("[CommonPass]" & txtZipPass.Text, row)
-                ZipPass = txtZipPass.Text
+                password = txtZipPass.Text
             End If
-            Dim aTempStr1 As String = Me.Zip(filepaths, ZipPass)
-            TempDirList.Add(System.IO.Path.GetDirectoryName(aTempStr1))
+            Dim zipPath As String = Me.Zip(filepaths, password)
+            TempDirList.Add(System.IO.Path.GetDirectoryName(zipPath))
             If chkDoubleCompress.Checked And txtZipPass.Text.Length > 0 Then
-                aTempStr1 = Me.Zip(New String() {aTempStr1}, txtZipPass.Text)
-                TempDirList.Add(Path.GetDirectoryName(aTempStr1))
+                zipPath = Me.Zip(New String() {zipPath}, txtZipPass.Text)
+                TempDirList.Add(Path.GetDirectoryName(zipPath))
                 Me.AppendLog("[DoublePass]" & txtZipPass.Text, row)
             End If
-            Return aTempStr1
+            Return zipPath
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
             Return ""
@@ -373,27 +373,27 @@ Partial Public Class MainForm
             Dim filePath As String = Path.Combine(tempdir, Path.GetFileNameWithoutExtension(filepaths(0)) & ".zip")
             Dim outputStream As New FileStream(filePath, FileMode.Create, FileAccess.Write, FileShare.Write)
             Dim crc As New Crc32()
-            Dim s As New ZipOutputStream(outputStream)
-            s.SetLevel(6)
+            Dim zipStream As New ZipOutputStream(outputStream)
+            zipStream.SetLevel(6)
             If pass.Length > 0 Then
-                s.Password = pass
+                zipStream.Password = pass
             End If
             For Each filePathName As String In filepaths
                 Dim fileName As String = (Path.GetFileName(filePathName)).Replace("\", "/")
-                Dim retEntry As ZipEntry = New ZipEntry(fileName)
+                Dim entry As ZipEntry = New ZipEntry(fileName)
                 Dim readStream As FileStream = New FileStream(filePathName, FileMode.Open, FileAccess.Read, FileShare.Read)
                 Dim buffer(CInt(readStream.Length) - 1) As Byte
                 readStream.Read(buffer, 0, buffer.Length)
                 readStream.Close()
                 crc.Reset()
                 crc.Update(buffer)
-                retEntry.Crc = crc.Value
-                retEntry.Size = buffer.Length
-                retEntry.DateTime = DateTime.Now
-                s.PutNextEntry(retEntry)
-                s.Write(buffer, 0, buffer.Length)
+                entry.Crc = crc.Value
+                entry.Size = buffer.Length
+                entry.DateTime = DateTime.Now
+                zipStream.PutNextEntry(entry)
+                zipStream.Write(buffer, 0, buffer.Length)
             Next
-            s.Close()
+            zipStream.Close()
             outputStream.Close()
             Return filePath
         Catch ex As Exception
@@ -439,7 +439,7 @@ Partial Public Class MainForm
         Try
             '送信リストの内容と共通のものを組み合わせる
             Dim defsubject As String = txtSubject.Text
-            Dim defmubody As String = txtBody.Text
+            Dim defbody As String = txtBody.Text
 
             Dim file0bodystr As String = ""
             Dim defsubjectlocal As String = ""
@@ -471,9 +471,9 @@ Partial Public Class MainForm
                         If chkFile0InSubject.Checked Then
                             Dim file0reader As New IO.StringReader(file0bodystr)
                             defsubject = file0reader.ReadLine()
-                            defmubody = file0reader.ReadToEnd()
+                            defbody = file0reader.ReadToEnd()
                         Else
-                            defmubody = file0bodystr
+                            defbody = file0bodystr
                         End If
                     End If
                 End If
@@ -485,14 +485,14 @@ Partial Public Class MainForm
             Select Case cboJoinList.Text
                 Case "個別詳細の後ろに結合"
                     defsubjectlocal = defsubjectlocal & defsubject
-                    defbodylocal = defbodylocal & defmubody
+                    defbodylocal = defbodylocal & defbody
                 Case "個別詳細の前に結合"
                     defsubjectlocal = defsubject & defsubjectlocal
-                    defbodylocal = defmubody & defbodylocal
+                    defbodylocal = defbody & defbodylocal
                 Case Else
                     '@共通部と個別部のNullをアウトする@
                     If defsubjectlocal = "" Then defsubjectlocal = defsubject
-                    If defbodylocal = "" Then defbodylocal = defmubody
+                    If defbodylocal = "" Then defbodylocal = defbody
             End Select
 
             mail.Headers.Add("Subject", defsubjectlocal)
