@@ -87,8 +87,7 @@ Partial Public Class MainForm
         Try
             Dim f As New FolderBrowserDialog()
             f.SelectedPath = txtExportPath.Text
-            Dim res As DialogResult = f.ShowDialog()
-            If res = System.Windows.Forms.DialogResult.OK Then
+            If f.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 txtExportPath.Text = f.SelectedPath
             End If
         Catch ex As Exception
