@@ -30,12 +30,12 @@ Partial Class MainForm
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.menu_MainForm_Close = New System.Windows.Forms.ToolStripMenuItem
         Me.編集ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.切り取りToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.コピーToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.コピーToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.貼り付けToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.削除ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.削除ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.検索ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.痴漢ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.置換ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.表示ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.列の非表示ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
@@ -459,35 +459,35 @@ Partial Class MainForm
         '
         '編集ToolStripMenuItem
         '
-        Me.編集ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.コピーToolStripMenuItem, Me.コピーToolStripMenuItem1, Me.削除ToolStripMenuItem, Me.削除ToolStripMenuItem1, Me.検索ToolStripMenuItem, Me.痴漢ToolStripMenuItem})
+        Me.編集ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.切り取りToolStripMenuItem, Me.コピーToolStripMenuItem, Me.貼り付けToolStripMenuItem, Me.削除ToolStripMenuItem, Me.検索ToolStripMenuItem, Me.置換ToolStripMenuItem})
         Me.編集ToolStripMenuItem.Enabled = False
         Me.編集ToolStripMenuItem.Name = "編集ToolStripMenuItem"
         Me.編集ToolStripMenuItem.Size = New System.Drawing.Size(41, 20)
         Me.編集ToolStripMenuItem.Text = "編集"
         '
+        '切り取りToolStripMenuItem
+        '
+        Me.切り取りToolStripMenuItem.Name = "切り取りToolStripMenuItem"
+        Me.切り取りToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.切り取りToolStripMenuItem.Text = "切り取り"
+        '
         'コピーToolStripMenuItem
         '
         Me.コピーToolStripMenuItem.Name = "コピーToolStripMenuItem"
         Me.コピーToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
-        Me.コピーToolStripMenuItem.Text = "切り取り"
+        Me.コピーToolStripMenuItem.Text = "コピー"
         '
-        'コピーToolStripMenuItem1
+        '貼り付けToolStripMenuItem
         '
-        Me.コピーToolStripMenuItem1.Name = "コピーToolStripMenuItem1"
-        Me.コピーToolStripMenuItem1.Size = New System.Drawing.Size(112, 22)
-        Me.コピーToolStripMenuItem1.Text = "コピー"
+        Me.貼り付けToolStripMenuItem.Name = "貼り付けToolStripMenuItem"
+        Me.貼り付けToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.貼り付けToolStripMenuItem.Text = "貼り付け"
         '
         '削除ToolStripMenuItem
         '
         Me.削除ToolStripMenuItem.Name = "削除ToolStripMenuItem"
         Me.削除ToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
-        Me.削除ToolStripMenuItem.Text = "貼り付け"
-        '
-        '削除ToolStripMenuItem1
-        '
-        Me.削除ToolStripMenuItem1.Name = "削除ToolStripMenuItem1"
-        Me.削除ToolStripMenuItem1.Size = New System.Drawing.Size(112, 22)
-        Me.削除ToolStripMenuItem1.Text = "削除"
+        Me.削除ToolStripMenuItem.Text = "削除"
         '
         '検索ToolStripMenuItem
         '
@@ -495,11 +495,11 @@ Partial Class MainForm
         Me.検索ToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
         Me.検索ToolStripMenuItem.Text = "検索"
         '
-        '痴漢ToolStripMenuItem
+        '置換ToolStripMenuItem
         '
-        Me.痴漢ToolStripMenuItem.Name = "痴漢ToolStripMenuItem"
-        Me.痴漢ToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
-        Me.痴漢ToolStripMenuItem.Text = "置換"
+        Me.置換ToolStripMenuItem.Name = "置換ToolStripMenuItem"
+        Me.置換ToolStripMenuItem.Size = New System.Drawing.Size(112, 22)
+        Me.置換ToolStripMenuItem.Text = "置換"
         '
         '表示ToolStripMenuItem
         '

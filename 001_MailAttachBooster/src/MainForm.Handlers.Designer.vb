@@ -13,12 +13,12 @@ Partial Class MainForm
     Friend WithEvents ファイルToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menu_MainForm_Close As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 編集ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 切り取りToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents コピーToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents コピーToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 貼り付けToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 削除ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents 削除ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 検索ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents 痴漢ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 置換ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 表示ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 列の非表示ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ツールToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
