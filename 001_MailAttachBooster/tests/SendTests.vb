@@ -2,7 +2,7 @@ Imports DRADETEC.Reader
 Imports ICSharpCode.SharpZipLib.Zip
 
 ''' <summary>
-''' Import (P2), edit (P3), clear (P4), export (P5) and send (P6), driven on the form against the
+''' Import, edit, clear, export and send, driven on the form against the
 ''' local mail servers (scripts/mail-servers.sh): alice and bob get the mails by local part.
 ''' </summary>
 Public Class SendTests
@@ -77,7 +77,7 @@ Public Class SendTests
     End Function
 
     ''' <summary>
-    ''' P2 + P6: a list file imported and sent: each mail with its attachments (row path and common
+    ''' A list file imported and sent: each mail with its attachments (row path and common
     ''' path, as they are) and the licence footer in the Maildirs; log box, SendLog, MessageID; a refused
     ''' row counted as failed; a second Send retries only that row.
     ''' </summary>
@@ -238,8 +238,8 @@ Public Class SendTests
     End Sub
 
     ''' <summary>
-    ''' P2 through "..." (file chosen, then read), a missing file's message; P3: a row with a
-    ''' MessageID is read-only once entered; P4: クリア keeps the list on Cancel, empties it on OK.
+    ''' Import through "..." (file chosen, then read), a missing file's message; a row with a
+    ''' MessageID is read-only once entered; クリア keeps the list on Cancel, empties it on OK.
     ''' </summary>
     <Fact>
     Public Sub ImportEditAndClear()
@@ -262,7 +262,7 @@ Public Class SendTests
     End Sub
 
     ''' <summary>
-    ''' P5: the offer after a send, 送信リスト出力 and File→エクスポート each write
+    ''' The offer after a send, 送信リスト出力 and File→エクスポート each write
     ''' &lt;export folder&gt;/&lt;yyyyMMddHHmmss&gt;SendList.txt (24-hour clock), CP932, tab-separated, strings
     ''' quoted; the export read back gives the rows again, the unsent one without MessageID.
     ''' </summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The licence list (P7), the window and help menus (P9), the logon choices (P10) and the file and
-''' folder choosers (P11), driven on the form; each box or dialog the code opens is answered.
+''' The licence list, the window and help menus, the logon choices and the file and
+''' folder choosers, driven on the form; each box or dialog the code opens is answered.
 ''' </summary>
 Public Class SettingsTests
 
@@ -19,7 +19,7 @@ Public Class SettingsTests
     End Function
 
     ''' <summary>
-    ''' P7: a list placed in the setting folder shows in the grid; 追加 refuses a listed domain and a code
+    ''' A list placed in the setting folder shows in the grid; 追加 refuses a listed domain and a code
     ''' that does not match; a listed domain whose code does not match still gets the footer.
     ''' </summary>
     <Fact>
@@ -57,7 +57,7 @@ Public Class SettingsTests
         StartTests.FirstStart()
     End Sub
 
-    ''' <summary>P9: ウインドウ's sizes (SizeChanged moves grpPop and txtLog from 1024 wide) and ヘルプ→バージョン情報.</summary>
+    ''' <summary>ウインドウ's sizes (SizeChanged moves grpPop and txtLog from 1024 wide) and ヘルプ→バージョン情報.</summary>
     <Fact>
     Public Sub WindowAndHelpMenus()
         Using form As MainForm = StartTests.Start()
@@ -74,7 +74,7 @@ Public Class SettingsTests
         End Using
     End Sub
 
-    ''' <summary>P10: cboSmtpAuth enables the account and the POP group; chkPopSSL sets 995, unticking asks for 110.</summary>
+    ''' <summary>cboSmtpAuth enables the account and the POP group; chkPopSSL sets 995, unticking asks for 110.</summary>
     <Fact>
     Public Sub LogonChoices()
         Using form As MainForm = StartTests.Start()
@@ -94,7 +94,7 @@ Public Class SettingsTests
         StartTests.FirstStart()
     End Sub
 
-    ''' <summary>P11: each chooser opens at its box's path (My Documents for no file) and fills the box on OK.</summary>
+    ''' <summary>Each chooser opens at its box's path (My Documents for no file) and fills the box on OK.</summary>
     <Fact>
     Public Sub ChoosersFillTheirBoxes()
         Dim home As String = TestHome.Use()

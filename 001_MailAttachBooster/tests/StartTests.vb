@@ -1,5 +1,5 @@
 ''' <summary>
-''' Start (P1) and settings (P8): the form made and loaded as Sub Main does it, closed and made again.
+''' Start and settings: the form made and loaded as Sub Main does it, closed and made again.
 ''' </summary>
 Public Class StartTests
 
@@ -33,7 +33,7 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' P1 + P8: the first start makes the setting folder and its list; the never-edited defaults
+    ''' The first start makes the setting folder and its list; the never-edited defaults
     ''' survive a close; what was typed, the window's place and size survive ファイル→閉じる.
     ''' </summary>
     <Fact>
