@@ -8,7 +8,7 @@ using Xunit;
 namespace DRADETEC.Tests
 {
 	/// <summary>
-	/// MailWriter で作ったメール、他のプログラムが作ったメールを MailReader で読む（ジョブ L1, L5）
+	/// MailWriter で作ったメール、他のプログラムが作ったメールを MailReader で読む
 	/// </summary>
 	public class MimeTests
 	{
@@ -24,10 +24,10 @@ namespace DRADETEC.Tests
 			return data;
 		}
 
-		// ---- ジョブ L1/L5: 作る → 読む ----
+		// ---- 作る → 読む ----
 
 		[Fact]
-		public void L1L5_MailWriterTextAndFile_ReadBackByMailReader()
+		public void MailWriterTextAndFile_ReadBackByMailReader()
 		{
 			MailWriter mail = new MailWriter();
 			mail.Headers.Add("From", "alice@example.com");

@@ -16,7 +16,7 @@ using static DRADETEC.Tests.TestServer;
 namespace DRADETEC.Tests
 {
 	/// <summary>
-	/// L4: PopClient で受信、L3: PopBeforeSMTP（scripts/mail-servers.sh のサーバーが相手）
+	/// PopClient で受信、PopBeforeSMTP（scripts/mail-servers.sh のサーバーが相手）
 	/// </summary>
 	public class PopTests
 	{

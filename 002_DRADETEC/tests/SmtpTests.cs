@@ -9,7 +9,7 @@ using static DRADETEC.Tests.TestServer;
 namespace DRADETEC.Tests
 {
 	/// <summary>
-	/// L2: SmtpClient で Connect → SendMail → Close（scripts/mail-servers.sh のサーバーが相手）
+	/// SmtpClient で Connect → SendMail → Close（scripts/mail-servers.sh のサーバーが相手）
 	/// </summary>
 	public class SmtpTests
 	{
